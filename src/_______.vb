@@ -41,6 +41,7 @@ Partial Public Class F_結果入力
     Private Adapter As OleDbDataAdapter
     Private SQL As OleDbCommand
     Private SQL2 As OleDbCommand
+    Private dataReader As OleDbDataReader
     Dim kyougino As Integer
     Dim kumino As Integer
 

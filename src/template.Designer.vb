@@ -39,6 +39,7 @@ Partial Class template
         BindingSource_総合成績 = New BindingSource(components)
         OpenFileDialog1 = New OpenFileDialog()
         FolderBrowserDialog1 = New FolderBrowserDialog()
+        ComboBox_トーナメント選択 = New ComboBox()
         CType(image, ComponentModel.ISupportInitialize).BeginInit()
         StatusStrip_footer.SuspendLayout()
         CType(BindingSource_総合成績, ComponentModel.ISupportInitialize).BeginInit()
@@ -111,6 +112,14 @@ Partial Class template
         ToolStripStatusLabel_space.Size = New Size(30, 18)
         ToolStripStatusLabel_space.Text = "           "
         ' 
+        ' ComboBox_トーナメント選択
+        ' 
+        ComboBox_トーナメント選択.DropDownStyle = ComboBoxStyle.DropDownList
+        ComboBox_トーナメント選択.Location = New Point(50, 4)
+        ComboBox_トーナメント選択.Name = "ComboBox_トーナメント選択"
+        ComboBox_トーナメント選択.Size = New Size(400, 33)
+        ComboBox_トーナメント選択.TabIndex = 1
+        ' 
         ' OpenFileDialog1
         ' 
         OpenFileDialog1.FileName = "OpenFileDialog1"
@@ -123,6 +132,7 @@ Partial Class template
         ClientSize = New Size(944, 351)
         Controls.Add(StatusStrip_footer)
         Controls.Add(image)
+        Controls.Add(ComboBox_トーナメント選択)
         Icon = CType(resources.GetObject("$this.Icon"), Icon)
         Name = "template"
         Text = "スイスホカタ法による総合成績集計"
@@ -150,4 +160,5 @@ Partial Class template
     Friend WithEvents BindingSource_総合成績 As BindingSource
     Friend WithEvents OpenFileDialog1 As OpenFileDialog
     Friend WithEvents FolderBrowserDialog1 As FolderBrowserDialog
+    Friend WithEvents ComboBox_トーナメント選択 As ComboBox
 End Class
