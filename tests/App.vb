@@ -41,6 +41,25 @@ Public Module App
         Return Screen(Of F_大会選択)()
     End Function
 
+    ''' <summary>Starts in trial mode, makes a new meet in the meet folder and opens it.</summary>
+    Function OpenNewMeet() As F_メインメニュー
+        Dim selection = StartAsTrial()
+        selection.新規大会作成.PerformClick()
+        selection.大会リスト.SelectedIndex = selection.大会リスト.Items.Count - 1
+        selection.大会選択.PerformClick()
+        Return Screen(Of F_メインメニュー)()
+    End Function
+
+    ''' <summary>Writes to the meet file directly, for what a test sets up beside the program.</summary>
+    Sub Execute(sql As String, Optional file As String = Nothing)
+        Using cn As New SqliteConnection("Data Source=" & If(file, Program.Module1.taikaipath).Replace("\", "/"))
+            cn.Open()
+            Using c As New SqliteCommand(sql, cn)
+                c.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Rows of the meet file, read directly.</summary>
     Function Rows(sql As String, Optional file As String = Nothing) As DataTable
         Using cn As New SqliteConnection("Data Source=" & If(file, Program.Module1.taikaipath).Replace("\", "/"))

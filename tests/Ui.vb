@@ -14,7 +14,7 @@ Public Module Ui
     Public ReadOnly Answers As New Queue(Of Object)
     Public ReadOnly Errors As New List(Of Exception)
     Private ReadOnly answered As New HashSet(Of Form)
-    Private pump As Form
+    Private pump As Control
 
     Sub Run(action As Action)
         If pump Is Nothing Then StartThread()
@@ -39,7 +39,7 @@ Public Module Ui
         Dim thread As New Thread(Sub()
                                      Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
                                      AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
-                                     pump = New Form With {.ShowInTaskbar = False}
+                                     pump = New Control()
                                      Dim handle As IntPtr = pump.Handle
                                      Dim timer As New Windows.Forms.Timer With {.Interval = 50}
                                      AddHandler timer.Tick, AddressOf AnswerDialogs
@@ -93,5 +93,52 @@ Public Module Ui
                 End If
             End If
         Next
+    End Sub
+End Module
+
+''' <summary>What a user does with the keyboard and mouse, done through the controls' own members.</summary>
+Public Module Hands
+
+    ''' <summary>
+    ''' Types into a grid cell as a user does: the cell becomes current, its edit box takes the text,
+    ''' and the cell is left for the next one, which validates the cell and commits the row's edit.
+    ''' </summary>
+    Sub Type(grid As DataGridView, row As Integer, column As Integer, text As String)
+        grid.CurrentCell = grid(column, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.NotifyCurrentCellDirty(True)
+        Leave(grid)
+    End Sub
+
+    ''' <summary>
+    ''' A new row of a grid bound to a table, as the grid commits one that a user has typed. Mono's
+    ''' DataGridView cannot take typing in its new row (mono/mono#12017: it adds blank rows and loses
+    ''' the text), so the row is added to the bound table, and its cells are then typed like any other.
+    ''' Returns the row's index in the grid.
+    ''' </summary>
+    Function NewRow(grid As DataGridView) As Integer
+        Dim table As DataTable = CType(grid.DataSource, DataTable)
+        grid.AllowUserToAddRows = False
+        Dim row As DataRow = table.Rows.Add()
+        grid.AllowUserToAddRows = True
+        Return table.DefaultView.Cast(Of DataRowView)().ToList().FindIndex(Function(v) v.Row Is row)
+    End Function
+
+    ''' <summary>
+    ''' Leaves the cell being edited as a user does: for another data row when there is one, which
+    ''' validates the cell and the row and commits the row; otherwise for the next cell of the row,
+    ''' and then out of the grid, which commits the row.
+    ''' </summary>
+    Sub Leave(grid As DataGridView)
+        Dim cell As DataGridViewCell = grid.CurrentCell
+        Dim other As Integer = Enumerable.Range(0, grid.RowCount).Where(Function(i) i <> cell.RowIndex AndAlso i <> grid.NewRowIndex).DefaultIfEmpty(-1).First()
+        If other >= 0 Then
+            grid.CurrentCell = grid(cell.ColumnIndex, other)
+        Else
+            Dim column As Integer = grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible AndAlso c.Index <> cell.ColumnIndex).Index
+            grid.CurrentCell = grid(column, cell.RowIndex)
+            CType(grid.BindingContext(grid.DataSource), CurrencyManager).EndCurrentEdit()
+        End If
     End Sub
 End Module
