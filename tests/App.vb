@@ -13,6 +13,7 @@ Public Module App
         Program.My.MyProject.Forms.F_水泳競技大会システム = Nothing
         Messages.Clear()
         Answers.Clear()
+        Errors.Clear()
         Folder = Path.Combine(Path.GetTempPath(), "swimtest-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Folder)
         Dim settings = Program.My.MySettings.Default

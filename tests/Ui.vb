@@ -101,36 +101,34 @@ Public Module Hands
 
     ''' <summary>
     ''' Types into a grid cell as a user does: the cell becomes current, its edit box takes the text,
-    ''' and the cell is left for the next one, which validates the cell and commits the row's edit.
+    ''' and the cell is left, which validates it and commits the row. A refused text is given up, as
+    ''' with Esc.
     ''' </summary>
-    Sub Type(grid As DataGridView, row As Integer, column As Integer, text As String)
+    Sub Type(grid As MonoForms.DataGridView, row As Integer, column As Integer, text As String)
         grid.CurrentCell = grid(column, row)
         grid.BeginEdit(True)
         grid.EditingControl.Text = text
-        grid.NotifyCurrentCellDirty(True)
         Leave(grid)
+        If grid.IsCurrentCellInEditMode Then grid.CancelEdit()
     End Sub
 
-    ''' <summary>
-    ''' A new row of a grid bound to a table, as the grid commits one that a user has typed. Mono's
-    ''' DataGridView cannot take typing in its new row (mono/mono#12017: it adds blank rows and loses
-    ''' the text), so the row is added to the bound table, and its cells are then typed like any other.
-    ''' Returns the row's index in the grid.
-    ''' </summary>
-    Function NewRow(grid As DataGridView) As Integer
-        Dim table As DataTable = CType(grid.DataSource, DataTable)
-        grid.AllowUserToAddRows = False
-        Dim row As DataRow = table.Rows.Add()
-        grid.AllowUserToAddRows = True
-        Return table.DefaultView.Cast(Of DataRowView)().ToList().FindIndex(Function(v) v.Row Is row)
+    ''' <summary>Clicks the grid's new row, and returns the index of the row it becomes.</summary>
+    Function NewRow(grid As MonoForms.DataGridView) As Integer
+        grid.CurrentCell = grid(grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index, grid.NewRowIndex)
+        Return grid.CurrentCell.RowIndex
     End Function
+
+    ''' <summary>Clicks a cell of the grid.</summary>
+    Sub Click(grid As MonoForms.DataGridView, row As Integer, column As Integer)
+        grid.CurrentCell = grid(column, row)
+    End Sub
 
     ''' <summary>
     ''' Leaves the cell being edited as a user does: for another data row when there is one, which
     ''' validates the cell and the row and commits the row; otherwise for the next cell of the row,
     ''' and then out of the grid, which commits the row.
     ''' </summary>
-    Sub Leave(grid As DataGridView)
+    Sub Leave(grid As MonoForms.DataGridView)
         Dim cell As DataGridViewCell = grid.CurrentCell
         Dim other As Integer = Enumerable.Range(0, grid.RowCount).Where(Function(i) i <> cell.RowIndex AndAlso i <> grid.NewRowIndex).DefaultIfEmpty(-1).First()
         If other >= 0 Then
@@ -138,7 +136,7 @@ Public Module Hands
         Else
             Dim column As Integer = grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible AndAlso c.Index <> cell.ColumnIndex).Index
             grid.CurrentCell = grid(column, cell.RowIndex)
-            CType(grid.BindingContext(grid.DataSource), CurrencyManager).EndCurrentEdit()
+            If grid.CurrentCell IsNot cell Then CType(grid.BindingContext(grid.DataSource), CurrencyManager).EndCurrentEdit()
         End If
     End Sub
 End Module

@@ -1,0 +1,124 @@
+' Stand-in for the parts of .NET's WinForms that Mono 6.8's WinForms gets wrong, so that the
+' program's screens work on Mono as they do on .NET. The program builds on these classes through
+' stubs/WinForms.vb; each member says which Mono fault it covers.
+
+''' <summary>A DateTimePicker whose Text takes any date text, as on .NET (Mono takes only its own display format).</summary>
+Public Class DateTimePicker
+    Inherits System.Windows.Forms.DateTimePicker
+
+    Public Overrides Property Text As String
+        Get
+            Return MyBase.Text
+        End Get
+        Set(value As String)
+            If String.IsNullOrEmpty(value) Then
+                MyBase.Text = value
+            Else
+                Me.Value = DateTime.Parse(value)
+            End If
+        End Set
+    End Property
+End Class
+
+''' <summary>A DataGridView bound to a table that keeps the table in step with its rows, as on .NET.</summary>
+Public Class DataGridView
+    Inherits System.Windows.Forms.DataGridView
+
+    Private adding As Boolean
+
+    ''' <summary>Mono never marks the current cell dirty: here it is dirty while its edit text differs from the cell's value.</summary>
+    Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
+        Get
+            Return IsCurrentCellInEditMode AndAlso EditingControl IsNot Nothing AndAlso EditingControl.Text <> CStr(CurrentCell.FormattedValue)
+        End Get
+    End Property
+
+    ''' <summary>Mono cannot size AllCells columns while binding a table that has rows: the columns are sized once bound.</summary>
+    Public Shadows Property DataSource As Object
+        Get
+            Return MyBase.DataSource
+        End Get
+        Set(value As Object)
+            Dim mode As DataGridViewAutoSizeColumnsMode = AutoSizeColumnsMode
+            AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+            MyBase.DataSource = value
+            AutoSizeColumnsMode = mode
+        End Set
+    End Property
+
+    Private ReadOnly Property Table As DataView
+        Get
+            Return TryCast(CType(BindingContext(DataSource, DataMember), CurrencyManager).List, DataView)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Mono adds the table's new row as soon as the grid's new row is entered, which adds blank rows
+    ''' and loses what is typed: that is left undone here.
+    ''' </summary>
+    Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Entering the new row moves Mono's binding position to that index, past the table's end, which
+    ''' puts the current cell back on the last row: the grid does not follow the position meanwhile.
+    ''' </summary>
+    Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+        If rowIndex < 0 OrElse rowIndex <> NewRowIndex OrElse Table Is Nothing Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        Dim manager = CType(BindingContext(DataSource, DataMember), CurrencyManager)
+        Dim follow = CType([Delegate].CreateDelegate(GetType(EventHandler), Me, GetType(System.Windows.Forms.DataGridView).GetMethod("OnListPositionChanged", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)), EventHandler)
+        RemoveHandler manager.PositionChanged, follow
+        Try
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        Finally
+            AddHandler manager.PositionChanged, follow
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Typing in the new row adds a row to the table, which the grid shows in its place, with
+    ''' DefaultValuesNeeded and UserAddedRow raised for it, as on .NET.
+    ''' </summary>
+    Public Overrides Function BeginEdit(selectAll As Boolean) As Boolean
+        If adding OrElse CurrentCell Is Nothing OrElse CurrentCell.RowIndex <> NewRowIndex OrElse Table Is Nothing Then Return MyBase.BeginEdit(selectAll)
+        adding = True
+        Try
+            Dim column As Integer = CurrentCell.ColumnIndex
+            AllowUserToAddRows = False
+            Dim added As DataRow = Table.Table.Rows.Add()
+            AllowUserToAddRows = True
+            Dim index As Integer = Table.Cast(Of DataRowView)().ToList().FindIndex(Function(v) v.Row Is added)
+            Dim args As New DataGridViewRowEventArgs(Rows(index))
+            OnDefaultValuesNeeded(args)
+            If Not MyBase.SetCurrentCellAddressCore(column, index, True, False, False) Then Return False
+            Dim handler = TryCast(Events(GetType(System.Windows.Forms.DataGridView).GetField("UserAddedRowEvent", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)), DataGridViewRowEventHandler)
+            If handler IsNot Nothing Then handler(Me, args)
+            If CurrentCell Is Nothing OrElse CurrentCell.RowIndex <> index Then Return False
+        Finally
+            adding = False
+        End Try
+        Return MyBase.BeginEdit(selectAll)
+    End Function
+
+    ''' <summary>Mono's Rows.RemoveAt takes the row off the grid only: here it deletes the table's row, which the grid follows.</summary>
+    Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+        Return New BoundRows(Me)
+    End Function
+
+    Private Class BoundRows
+        Inherits DataGridViewRowCollection
+
+        Public Sub New(grid As System.Windows.Forms.DataGridView)
+            MyBase.New(grid)
+        End Sub
+
+        Public Overrides Sub RemoveAt(index As Integer)
+            Dim grid = CType(DataGridView, DataGridView)
+            If grid.DataSource Is Nothing OrElse grid.Table Is Nothing OrElse index = grid.NewRowIndex Then
+                MyBase.RemoveAt(index)
+            Else
+                grid.Table(index).Delete()
+            End If
+        End Sub
+    End Class
+End Class

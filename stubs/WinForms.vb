@@ -1,0 +1,12 @@
+' The program's DataGridView and DateTimePicker are those of stubs/MonoForms, which stand in for
+' .NET's behaviour where Mono 6.8's WinForms differs (see stubs/MonoForms/MonoForms.vb).
+Namespace Global.System.Windows.Forms
+
+    Friend Class DataGridView
+        Inherits Global.MonoForms.DataGridView
+    End Class
+
+    Friend Class DateTimePicker
+        Inherits Global.MonoForms.DateTimePicker
+    End Class
+End Namespace
