@@ -163,7 +163,7 @@ Public Class F_エントリー登録
                         Exit For
                     Else
                         '時間変換処理
-                        Dim Time As String = r("エントリータイム")  '番号格納
+                        Dim Time As String = r("エントリータイム").ToString()  '番号格納
                         Time = Timehenkann(Time)    'タイム変換処理の呼び出し
                         r("エントリータイム") = Time            '書き戻し
 

@@ -102,11 +102,11 @@ Public Module Hands
     ''' <summary>
     ''' Types into a grid cell as a user does: the cell becomes current, its edit box takes the text,
     ''' and the cell is left, which validates it and commits the row. A refused text is given up, as
-    ''' with Esc.
+    ''' with Esc; a cell that does not go into editing takes nothing.
     ''' </summary>
     Sub Type(grid As MonoForms.DataGridView, row As Integer, column As Integer, text As String)
         grid.CurrentCell = grid(column, row)
-        grid.BeginEdit(True)
+        If Not grid.BeginEdit(True) Then Return
         grid.EditingControl.Text = text
         Leave(grid)
         If grid.IsCurrentCellInEditMode Then grid.CancelEdit()

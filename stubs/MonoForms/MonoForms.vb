@@ -25,6 +25,7 @@ Public Class DataGridView
     Inherits System.Windows.Forms.DataGridView
 
     Private adding As Boolean
+    Private validated As DataGridViewCellEventArgs
 
     ''' <summary>Mono never marks the current cell dirty: here it is dirty while its edit text differs from the cell's value.</summary>
     Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
@@ -93,12 +94,29 @@ Public Class DataGridView
             If Not MyBase.SetCurrentCellAddressCore(column, index, True, False, False) Then Return False
             Dim handler = TryCast(Events(GetType(System.Windows.Forms.DataGridView).GetField("UserAddedRowEvent", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)), DataGridViewRowEventHandler)
             If handler IsNot Nothing Then handler(Me, args)
-            If CurrentCell Is Nothing OrElse CurrentCell.RowIndex <> index Then Return False
+            If added.RowState = DataRowState.Detached Then Return False
         Finally
             adding = False
         End Try
         Return MyBase.BeginEdit(selectAll)
     End Function
+
+    ''' <summary>
+    ''' Mono raises CellValidated before it stores the cell's new value, so a handler that reads or
+    ''' rewrites the value is undone: CellValidated is raised once the value is stored, as on .NET.
+    ''' </summary>
+    Protected Overrides Sub OnCellValidated(e As DataGridViewCellEventArgs)
+        validated = e
+    End Sub
+
+    Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
+        If validated IsNot Nothing Then
+            Dim stored As DataGridViewCellEventArgs = validated
+            validated = Nothing
+            MyBase.OnCellValidated(stored)
+        End If
+        MyBase.OnCellEndEdit(e)
+    End Sub
 
     ''' <summary>Mono's Rows.RemoveAt takes the row off the grid only: here it deletes the table's row, which the grid follows.</summary>
     Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
