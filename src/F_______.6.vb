@@ -405,7 +405,7 @@ Public Class F_競技開始時刻
                     End Select
 
                 ' A relay is timed by its total distance, so 4×25m uses the 100m relay duration,
-                ' and likewise for 4×50m and 4×100m.
+                ' and likewise for 4×50m, 4×100m and 4×200m.
                 Case "4×25m"
 
                     Select Case Table.Rows(intCount - 1)("種目")
@@ -444,6 +444,16 @@ Public Class F_競技開始時刻
                         Case "メドレーリレー"
 
                             所要時間 = _400_メドレーリレー
+
+                    End Select
+
+                Case "4×200m"
+
+                    Select Case Table.Rows(intCount - 1)("種目")
+
+                        Case "フリーリレー"
+
+                            所要時間 = _800_フリーリレー
 
                     End Select
 

@@ -172,10 +172,12 @@ Public Class F_メインメニュー
                             SQL.ExecuteNonQuery()
                             cn.Close()
                         Else
+                            cn.Close()
                             Exit Sub
                         End If
                     Else
                         MessageBox.Show("競技開始後に再班組はできません。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        cn.Close()
                         Exit Sub
                     End If
                 Else
@@ -410,6 +412,7 @@ Public Class F_メインメニュー
                     End If
                 Catch ex As Exception
                     MessageBox.Show("エントリー番号に欠番( " & i & " )があります。" & vbCrLf & "班組を中止します。エントリー登録でデータを修正後，再度班組を行ってください。", "エラー終了", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    cn.Close()
                     Exit Sub
                 End Try
 
@@ -568,7 +571,7 @@ Public Class F_メインメニュー
                         ' VALUES is positional with no column list, so it must match the column
                         ' count and order of T_エントリー情報. Changing that table means updating every
                         ' INSERT in this method.
-                        SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ",NULL,NULL," & R("クラス区分") & ",NULL,NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                        SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ",NULL,NULL," & R("クラス区分") & ",NULL,NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                         SQL.ExecuteNonQuery()
                         l = l + 1
                         qq = qq + 1
@@ -590,7 +593,7 @@ Public Class F_メインメニュー
                             R("事由") = "対象外"
                             R("組") = j
                             R("レーン") = mushaki(laneMax)
-                            SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ",NULL,NULL," & R("クラス区分") & ",NULL,NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                            SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ",NULL,NULL," & R("クラス区分") & ",NULL,NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                             SQL.ExecuteNonQuery()
                             qq = qq + 1
                         Next
@@ -606,7 +609,7 @@ Public Class F_メインメニュー
                             R("組") = j
                             R("レーン") = mushaki(laneMax)
                             qq = qq + 1
-                            SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ",NULL,NULL," & R("クラス区分") & ",NULL,NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                            SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ",NULL,NULL," & R("クラス区分") & ",NULL,NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                             SQL.ExecuteNonQuery()
 
                             R("エントリー番号") = qq + 1
@@ -619,7 +622,7 @@ Public Class F_メインメニュー
                             R("組") = j
                             R("レーン") = mushaki(laneMax - 1)
                             qq = qq + 1
-                            SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ",NULL,NULL," & R("クラス区分") & ",NULL,NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                            SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ",NULL,NULL," & R("クラス区分") & ",NULL,NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                             SQL.ExecuteNonQuery()
                         Next
                     Case 0
@@ -641,7 +644,7 @@ Public Class F_メインメニュー
                         R("組") = 1
                         R("レーン") = j + Number_of_Track_Passed
                         qq = qq + 1
-                        SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ", NULL, NULL, " & R("クラス区分") & ", NULL, NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
+                        SQL.CommandText = "INSERT INTO T_エントリー情報 VALUES (" & R("エントリー番号") & ", NULL, NULL, " & R("クラス区分") & ", NULL, NULL,'" & R("エントリー距離") & "','" & R("エントリー種目") & "','" & R("エントリータイム") & "',NULL," & R("プログラムNo") & "," & R("組") & "," & R("レーン") & ",NULL,NULL,NULL,'" & R("事由") & "',NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL,NULL)"
                         SQL.ExecuteNonQuery()
 
                     Next
