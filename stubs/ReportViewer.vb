@@ -1,7 +1,7 @@
 ' Stand-in for Microsoft.Reporting.WinForms (the report renderer), which cannot be had here. It is not
 ' a renderer: RefreshReport reads the embedded .rdlc layout named by ReportEmbeddedResource, and shows
-' the rows of each table that the layout holds, with the table's column headings and fields, taken
-' from the data source of the same data set name. A missing layout or data source shows its error.
+' its text boxes and the rows of each of its tables, with the table's headings and fields, taken from
+' the data source of the table's data set. A missing layout or data source shows its error instead.
 Imports System.Collections.ObjectModel
 Imports System.Text.RegularExpressions
 Imports System.Xml.Linq
@@ -53,14 +53,20 @@ Namespace Global.Microsoft.Reporting.WinForms
                 If stream Is Nothing Then Throw New InvalidOperationException("レポート定義 '" & LocalReport.ReportEmbeddedResource & "' が指定されていません。")
                 Dim layout As XElement = XDocument.Load(stream).Root
                 Dim ns As XNamespace = layout.Name.Namespace
-                page.Controls.Add(New Label With {.Text = LocalReport.DisplayName, .AutoSize = True, .Font = New Font(Font.FontFamily, 14)})
-                For Each table As XElement In layout.Descendants(ns + "Tablix")
-                    Dim dataSetName As String = table.Element(ns + "DataSetName").Value
-                    Dim source As ReportDataSource = LocalReport.DataSources.FirstOrDefault(Function(s) s.Name = dataSetName)
-                    If source Is Nothing Then Throw New InvalidOperationException("データ ソース '" & dataSetName & "' のデータ ソース インスタンスが指定されていません。")
+                For Each dataSet As XElement In layout.Descendants(ns + "DataSet")
+                    Dim name As String = dataSet.Attribute("Name").Value
+                    If Not LocalReport.DataSources.Any(Function(s) s.Name = name) Then Throw New InvalidOperationException("データ ソース '" & name & "' のデータ ソース インスタンスが指定されていません。")
+                Next
+                For Each item As XElement In layout.Element(ns + "Body").Element(ns + "ReportItems").Elements()
+                    If item.Name = ns + "Textbox" Then
+                        page.Controls.Add(New Label With {.Text = item.Descendants(ns + "Value").First().Value, .AutoSize = True, .Font = New Font(Font.FontFamily, 14)})
+                        Continue For
+                    End If
+                    Dim dataSetName As String = item.Element(ns + "DataSetName").Value
+                    Dim source As ReportDataSource = LocalReport.DataSources.First(Function(s) s.Name = dataSetName)
                     Dim fields = layout.Descendants(ns + "DataSet").First(Function(d) d.Attribute("Name").Value = dataSetName).Descendants(ns + "Field").ToDictionary(Function(f) f.Attribute("Name").Value, Function(f) f.Element(ns + "DataField").Value)
-                    Dim lines = table.Descendants(ns + "TablixRow").Select(Function(r) r.Descendants(ns + "Value").Select(Function(v) v.Value).ToList()).ToList()
-                    Dim grid As New DataGridView With {.ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False, .Width = Width - 30, .Height = Height - 60}
+                    Dim lines = item.Descendants(ns + "TablixRow").Select(Function(r) r.Descendants(ns + "Value").Select(Function(v) v.Value).ToList()).ToList()
+                    Dim grid As New DataGridView With {.Name = item.Attribute("Name").Value, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False, .Width = Width - 30, .Height = Height - 60}
                     For Each heading As String In lines(0)
                         grid.Columns.Add(heading, heading)
                     Next

@@ -26,9 +26,9 @@ Public Module App
         Return main
     End Function
 
-    ''' <summary>The screen of type T now shown in the main window.</summary>
+    ''' <summary>The screen of type T now shown in the main window, the frontmost of them.</summary>
     Function Screen(Of T As Form)() As T
-        Return Program.My.MyProject.Forms.F_水泳競技大会システム.Controls.OfType(Of T)().Last(Function(f) Not f.IsDisposed)
+        Return Program.My.MyProject.Forms.F_水泳競技大会システム.Controls.OfType(Of T)().First(Function(f) Not f.IsDisposed)
     End Function
 
     Function Shown(Of T As Form)() As Boolean
