@@ -246,10 +246,10 @@ Partial Public Class F_結果入力
 
     Private Sub 学年2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles 学年2.TextChanged
         If CType(スタートリスト.CurrentItem, Control).Controls("学年2").Text = "" Then
-            Lap.CurrentRow.Cells("学種学年等").Value = DBNull.Value
+            Lap.CurrentRow.Cells("学年").Value = DBNull.Value
 
         Else
-            Lap.CurrentRow.Cells("学種学年等").Value = CType(スタートリスト.CurrentItem, Control).Controls("学年2").Text
+            Lap.CurrentRow.Cells("学年").Value = CType(スタートリスト.CurrentItem, Control).Controls("学年2").Text
         End If
     End Sub
 

@@ -36,21 +36,29 @@ Public Module Ui
 
     Private Sub StartThread()
         Dim ready As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
         Dim thread As New Thread(Sub()
-                                     Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
-                                     AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
-                                     pump = New Control()
-                                     Dim handle As IntPtr = pump.Handle
-                                     Dim timer As New Windows.Forms.Timer With {.Interval = 50}
-                                     AddHandler timer.Tick, AddressOf AnswerDialogs
-                                     timer.Start()
-                                     ready.Set()
-                                     Application.Run()
+                                     Try
+                                         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                                         AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
+                                         pump = New Control()
+                                         Dim handle As IntPtr = pump.Handle
+                                         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+                                         AddHandler timer.Tick, AddressOf AnswerDialogs
+                                         timer.Start()
+                                     Catch ex As Exception
+                                         failure = ex
+                                         pump = Nothing
+                                     Finally
+                                         ready.Set()
+                                     End Try
+                                     If failure Is Nothing Then Application.Run()
                                  End Sub)
         thread.SetApartmentState(ApartmentState.STA)
         thread.IsBackground = True
         thread.Start()
         ready.WaitOne()
+        If failure IsNot Nothing Then Throw New InvalidOperationException("The UI thread could not start.", failure)
     End Sub
 
     ''' <summary>Lets the program's own timers and queued messages run for a while.</summary>
@@ -117,6 +125,11 @@ Public Module Hands
         grid.CurrentCell = grid(grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index, grid.NewRowIndex)
         Return grid.CurrentCell.RowIndex
     End Function
+
+    ''' <summary>Double-clicks a control where it stands (its DoubleClick, as the mouse raises it).</summary>
+    Sub DoubleClick(control As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, New Object() {EventArgs.Empty})
+    End Sub
 
     ''' <summary>Clicks a cell of the grid.</summary>
     Sub Click(grid As MonoForms.DataGridView, row As Integer, column As Integer)

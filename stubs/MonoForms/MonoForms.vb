@@ -34,7 +34,11 @@ Public Class DataGridView
         End Get
     End Property
 
-    ''' <summary>Mono cannot size AllCells columns while binding a table that has rows: the columns are sized once bound.</summary>
+    ''' <summary>
+    ''' Mono cannot size AllCells columns while binding a table that has rows: the columns are sized
+    ''' once bound. Nor does it add columns for the columns that a bound table gains later, as a Fill
+    ''' of an empty table does: the grid is bound again when such a table is reset.
+    ''' </summary>
     Public Shadows Property DataSource As Object
         Get
             Return MyBase.DataSource
@@ -42,10 +46,22 @@ Public Class DataGridView
         Set(value As Object)
             Dim mode As DataGridViewAutoSizeColumnsMode = AutoSizeColumnsMode
             AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+            If watched IsNot Nothing Then RemoveHandler watched.ListChanged, AddressOf Reset
             MyBase.DataSource = value
+            watched = If(value Is Nothing OrElse BindingContext Is Nothing, Nothing, CType(BindingContext(value, DataMember), CurrencyManager))
+            If watched IsNot Nothing Then AddHandler watched.ListChanged, AddressOf Reset
             AutoSizeColumnsMode = mode
         End Set
     End Property
+
+    Private watched As CurrencyManager
+
+    Private Sub Reset(sender As Object, e As System.ComponentModel.ListChangedEventArgs)
+        If e.ListChangedType <> System.ComponentModel.ListChangedType.Reset OrElse Not AutoGenerateColumns OrElse Columns.Count >= watched.GetItemProperties().Count Then Return
+        Dim source As Object = DataSource
+        DataSource = Nothing
+        DataSource = source
+    End Sub
 
     Private ReadOnly Property Table As DataView
         Get
