@@ -1,4 +1,4 @@
-' The program's DataGridView and DateTimePicker are those of stubs/MonoForms, which stand in for
+' The program's DataGridView, DateTimePicker and Label are those of stubs/MonoForms, which stand in for
 ' .NET's behaviour where Mono 6.8's WinForms differs (see stubs/MonoForms/MonoForms.vb).
 Namespace Global.System.Windows.Forms
 
@@ -8,5 +8,9 @@ Namespace Global.System.Windows.Forms
 
     Friend Class DateTimePicker
         Inherits Global.MonoForms.DateTimePicker
+    End Class
+
+    Friend Class Label
+        Inherits Global.MonoForms.Label
     End Class
 End Namespace

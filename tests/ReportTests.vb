@@ -8,7 +8,7 @@ Public Class ReportTests
         Dim page As Control = viewer.Controls(0)
         Dim lines As New List(Of String)
         For Each item As Control In page.Controls
-            If TypeOf item Is Label Then lines.Add(item.Text)
+            If TypeOf item Is MonoForms.Label Then lines.Add(item.Text)
             If TypeOf item Is MonoForms.DataGridView Then
                 Dim grid = CType(item, MonoForms.DataGridView)
                 lines.AddRange(grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value)))))

@@ -1,7 +1,7 @@
 Public Class ResultsTests
 
     ''' <summary>The seeded meet of RunMeetTests with records on event 1 (大会記録 31.00, 制限突破記録 33.00), opened at 結果入力.</summary>
-    Private Shared Function OpenResults() As F_結果入力
+    Friend Shared Function OpenResults() As F_結果入力
         Dim menu = Meet.Setup()
         Meet.Lanes(6)
         Meet.AddEvent(1, "予選", "50m", "自由形", points:=1, record:="   31.00")

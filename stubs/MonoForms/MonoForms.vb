@@ -20,6 +20,16 @@ Public Class DateTimePicker
     End Property
 End Class
 
+''' <summary>A Label that draws a line taller than itself, clipped, as on .NET (Mono's draws only lines that fit whole, so the projector's 120-point counts and times showed nothing).</summary>
+Public Class Label
+    Inherits System.Windows.Forms.Label
+
+    Public Sub New()
+        Dim format = CType(GetType(System.Windows.Forms.Label).GetField("string_format", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Me), Drawing.StringFormat)
+        format.FormatFlags = format.FormatFlags And Not Drawing.StringFormatFlags.LineLimit
+    End Sub
+End Class
+
 ''' <summary>A DataGridView bound to a table that keeps the table in step with its rows, as on .NET.</summary>
 Public Class DataGridView
     Inherits System.Windows.Forms.DataGridView
@@ -37,7 +47,9 @@ Public Class DataGridView
     ''' <summary>
     ''' Mono cannot size AllCells columns while binding a table that has rows: the columns are sized
     ''' once bound. Nor does it add columns for the columns that a bound table gains later, as a Fill
-    ''' of an empty table does: the grid is bound again when such a table is reset.
+    ''' of an empty table does: the grid is bound again when such a table is reset. Mono's binding
+    ''' also puts the first row in edit, so that what is set on it stays pending until another row
+    ''' is current: that edit is given up, as .NET starts none.
     ''' </summary>
     Public Shadows Property DataSource As Object
         Get
@@ -50,6 +62,7 @@ Public Class DataGridView
             MyBase.DataSource = value
             watched = If(value Is Nothing OrElse BindingContext Is Nothing, Nothing, CType(BindingContext(value, DataMember), CurrencyManager))
             If watched IsNot Nothing Then AddHandler watched.ListChanged, AddressOf Reset
+            If watched IsNot Nothing AndAlso watched.Position >= 0 Then watched.CancelCurrentEdit()
             AutoSizeColumnsMode = mode
         End Set
     End Property
