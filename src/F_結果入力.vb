@@ -20,52 +20,32 @@ Partial Public Class F_結果入力
         Me.Lap.DataSource = dt
     End Sub
 
-    Private Sub 次組_Click(sender As Object, e As EventArgs) Handles 次組.Click
+    ''' <summary>Saves the heat, moves to heat 組, sets the heat buttons by where it stands among kumisuu's heats, and shows it.</summary>
+    Private Sub 組移動(組 As Integer)
         If Not 組保存() Then Return
-        kumino += 1
+        kumino = 組
         組数字.Text = kumino
-        前組.Enabled = True
-        最初組.Enabled = True
-        If kumino = kumisuu Then
-            次組.Enabled = False
-            最終組.Enabled = False
-        End If
+        前組.Enabled = kumino > 1
+        最初組.Enabled = kumino > 1
+        次組.Enabled = kumino < kumisuu
+        最終組.Enabled = kumino < kumisuu
         組表示()
+    End Sub
+
+    Private Sub 次組_Click(sender As Object, e As EventArgs) Handles 次組.Click
+        組移動(kumino + 1)
     End Sub
 
     Private Sub 前組_Click(sender As Object, e As EventArgs) Handles 前組.Click
-        If Not 組保存() Then Return
-        kumino -= 1
-        組数字.Text = kumino
-        次組.Enabled = True
-        最終組.Enabled = True
-        If kumino = 1 Then
-            前組.Enabled = False
-            最初組.Enabled = False
-        End If
-        組表示()
+        組移動(kumino - 1)
     End Sub
 
     Private Sub 最初組_Click(sender As Object, e As EventArgs) Handles 最初組.Click
-        If Not 組保存() Then Return
-        kumino = 1
-        組数字.Text = kumino
-        前組.Enabled = False
-        最初組.Enabled = False
-        次組.Enabled = True
-        最終組.Enabled = True
-        組表示()
+        組移動(1)
     End Sub
 
     Private Sub 最終組_Click(sender As Object, e As EventArgs) Handles 最終組.Click
-        If Not 組保存() Then Return
-        kumino = kumisuu
-        組数字.Text = kumino
-        次組.Enabled = False
-        最終組.Enabled = False
-        前組.Enabled = True
-        最初組.Enabled = True
-        組表示()
+        組移動(kumisuu)
     End Sub
 
     ''' <summary>Saves the heat and reads it again, so the start list and the grid show what is stored.</summary>
