@@ -52,7 +52,6 @@ Public Class F_大会選択
         ofdg.CheckFileExists = False
         ofdg.Title = "フォルダを指定してください"
         If (ofdg.ShowDialog = DialogResult.OK) Then
-            My.Settings.shoujyouPath = ofdg.FileName
             フォルダパス.Text = Path.GetDirectoryName(ofdg.FileName)
         End If
         ' If the dialog is cancelled, the old folder is kept, but the list is still rebuilt.
@@ -259,7 +258,7 @@ Public Class F_大会選択
         ' The list is bubble-sorted by name so that numbers ascend. Num then becomes the last
         ' number in an unbroken run starting at 01. For files 01, 02 and 04, num is 2 and the new
         ' file is SWIMDATA03.mdb.
-        If ct - 1 > 1 Then
+        If ct - 1 >= 1 Then
             For j = 2 To ct - 1
                 For i = ct - 1 To j Step -1
                     If Item(i) < Item(i - 1) Then
@@ -293,8 +292,8 @@ n1:
             Exit Sub
         End If
 
-        ' File.Copy does not overwrite by default, so it throws if a file of that name already
-        ' exists.
+        ' File.Copy does not overwrite by default; num + 1 is the first free number, so no file of
+        ' that name exists yet.
         System.IO.File.Copy(taikaipath2, フォルダパス.Text & "\" & NewFileName)
         MessageBox.Show("大会を新規登録しました。（ファイル名" & NewFileName & "）" & vbNewLine & "【基本設定】で、大会実施日や大会名などを入力してください。",
             "新規大会作成", MessageBoxButtons.OK, MessageBoxIcon.Information)

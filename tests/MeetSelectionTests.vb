@@ -25,6 +25,17 @@ Public Class MeetSelectionTests
     End Sub
 
     <Fact>
+    Sub 大会ファイルが一つでも01からの空き番号で作る()
+        Ui.Run(Sub()
+                   App.Start()
+                   File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "template.mdb"), Path.Combine(App.Folder, "SWIMDATA02.mdb"))
+                   App.Screen(Of F_初回認証)().体験版.PerformClick()
+                   App.Screen(Of F_大会選択)().新規大会作成.PerformClick()
+                   Assert.True(File.Exists(Path.Combine(App.Folder, "SWIMDATA01.mdb")))
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub パス設定で選んだフォルダの大会が名前と日付つきで並ぶ()
         Ui.Run(Sub()
                    Dim selection = App.StartAsTrial()
@@ -36,6 +47,7 @@ Public Class MeetSelectionTests
                    selection.パス設定.PerformClick()
                    Assert.Equal(other, selection.フォルダパス.Text)
                    Assert.Equal(other, Program.My.MySettings.Default.Path)
+                   Assert.Equal("C:\Windows", Program.My.MySettings.Default.shoujyouPath)
                    Assert.Equal("SWIMDATA03.mdb　　" & CStr(#4/1/2026#) & "～" & CStr(#4/2/2026#) & "　　春季大会", Assert.Single(selection.大会リスト.Items.Cast(Of String)()))
                End Sub)
     End Sub
