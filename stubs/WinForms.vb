@@ -1,5 +1,5 @@
-' The program's DataGridView, DateTimePicker and Label are those of stubs/MonoForms, which stand in for
-' .NET's behaviour where Mono 6.8's WinForms differs (see stubs/MonoForms/MonoForms.vb).
+' The program's DataGridView, DateTimePicker, Label and Process are those of stubs/MonoForms, which stand
+' in for .NET's behaviour where Mono 6.8 differs (see stubs/MonoForms/MonoForms.vb).
 Namespace Global.System.Windows.Forms
 
     Friend Class DataGridView
@@ -12,5 +12,12 @@ Namespace Global.System.Windows.Forms
 
     Friend Class Label
         Inherits Global.MonoForms.Label
+    End Class
+End Namespace
+
+Namespace Global.System.Diagnostics
+
+    Friend Class Process
+        Inherits Global.MonoForms.Process
     End Class
 End Namespace

@@ -4,9 +4,10 @@ Imports Program = 水泳競技大会システム
 Public Class CT2000Tests
 
     ''' <summary>The device stand-in on a port of its own, ready to send its channel and time pairs.</summary>
-    Private Shared Function Device(port As String, ParamArray pairs As String()) As Process
-        Dim started As Process = Process.Start(New ProcessStartInfo("mono", "CT2000.exe " & port & " " & String.Join(" ", pairs)) With {
-            .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+    Private Shared Function Device(port As String, ParamArray pairs As String()) As MonoForms.Process
+        Dim started As New MonoForms.Process With {.StartInfo = New ProcessStartInfo("mono", "CT2000.exe " & port & " " & String.Join(" ", pairs)) With {
+            .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}}
+        started.Start()
         Assert.StartsWith("CT2000 ready", started.StandardOutput.ReadLine())
         Return started
     End Function
@@ -14,7 +15,7 @@ Public Class CT2000Tests
     <Fact>
     Sub 取込フォームは装置のタイムをチャンネルごとに表示して保存し_CT2000取込が組のレーンに入れる()
         Dim port As String = "/dev/ttyUSB7"
-        Dim ct2000 As Process = Device(port, "3", "00:30.50", "1", "00:35.00")
+        Dim ct2000 As MonoForms.Process = Device(port, "3", "00:30.50", "1", "00:35.00")
         Try
             Ui.Run(Sub()
                        Dim results = ResultsTests.OpenResults()

@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports Microsoft.Reporting.WinForms
 
 Public Class ReportTests
@@ -19,7 +18,7 @@ Public Class ReportTests
 
     ''' <summary>Holds Shift down on the display, as a user does while clicking a print button.</summary>
     Private Shared Sub Shift(down As Boolean)
-        Process.Start("xdotool", If(down, "keydown", "keyup") & " shift").WaitForExit()
+        MonoForms.Process.Start("xdotool", If(down, "keydown", "keyup") & " shift").WaitForExit()
         Ui.Wait(200)
     End Sub
 

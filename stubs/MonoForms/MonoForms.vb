@@ -1,6 +1,15 @@
-' Stand-in for the parts of .NET's WinForms that Mono 6.8's WinForms gets wrong, so that the
-' program's screens work on Mono as they do on .NET. The program builds on these classes through
-' stubs/WinForms.vb; each member says which Mono fault it covers.
+' Stand-in for the parts of .NET's WinForms that Mono 6.8's WinForms gets wrong, and for Process.Start
+' of a document, so that the program's screens work on Mono as they do on .NET. The program builds on
+' these classes through stubs/WinForms.vb; each member says which Mono fault it covers.
+
+''' <summary>A Process whose Start opens a document in the desktop's viewer, as on .NET (Mono 6.8 throws "Access denied" for a file that is not executable, mono/mono#19836): the document goes to xdg-open.</summary>
+Public Class Process
+    Inherits System.Diagnostics.Process
+
+    Public Shared Overloads Function Start(fileName As String) As System.Diagnostics.Process
+        Return Start("xdg-open", """" & fileName & """")
+    End Function
+End Class
 
 ''' <summary>A DateTimePicker whose Text takes any date text, as on .NET (Mono takes only its own display format).</summary>
 Public Class DateTimePicker
