@@ -52,14 +52,14 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             Set(value As Object)
                 If table IsNot Nothing Then
                     RemoveHandler table.DefaultView.ListChanged, AddressOf ListChanged
-                    RemoveHandler table.ColumnChanged, AddressOf ColumnChanged
+                    RemoveHandler table.RowChanged, AddressOf RowChanged
                 End If
                 If manager IsNot Nothing Then RemoveHandler manager.PositionChanged, AddressOf PositionChanged
                 table = CType(value, DataTable)
                 manager = Nothing
                 If table IsNot Nothing Then
                     AddHandler table.DefaultView.ListChanged, AddressOf ListChanged
-                    AddHandler table.ColumnChanged, AddressOf ColumnChanged
+                    AddHandler table.RowChanged, AddressOf RowChanged
                     If BindingContext IsNot Nothing Then
                         manager = CType(BindingContext(table), CurrencyManager)
                         AddHandler manager.PositionChanged, AddressOf PositionChanged
@@ -187,8 +187,8 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             Next
         End Sub
 
-        ''' <summary>A change made to the row elsewhere, such as in a grid on the same table, shows in its item.</summary>
-        Private Sub ColumnChanged(sender As Object, e As DataColumnChangeEventArgs)
+        ''' <summary>A change made to the row elsewhere, such as in a grid on the same table, shows in its item once the row takes it.</summary>
+        Private Sub RowChanged(sender As Object, e As DataRowChangeEventArgs)
             If writing Then Return
             Dim item As DataRepeaterItem = items.FirstOrDefault(Function(i) i.Tag Is e.Row)
             If item IsNot Nothing Then Fill(item)

@@ -1,12 +1,12 @@
 Public Class ResultsTests
 
-    ''' <summary>The seeded meet of RunMeetTests with records on event 1 (大会記録 31.00, 制限突破記録 33.00), opened at 結果入力.</summary>
+    ''' <summary>The seeded meet of RunMeetTests with records on event 1 (大会記録 31.00, 制限突破記録 33.00, 参加制限記録 45.00), opened at 結果入力.</summary>
     Friend Shared Function OpenResults() As F_結果入力
         Dim menu = Meet.Setup()
         Meet.Lanes(6)
         Meet.AddEvent(1, "予選", "50m", "自由形", points:=1, record:="   31.00")
         Meet.AddEvent(2, "決勝", "50m", "自由形", points:=1)
-        App.Execute("UPDATE T_競技順 SET 制限突破記録 = '   33.00' WHERE 競技順 = 1")
+        App.Execute("UPDATE T_競技順 SET 制限突破記録 = '   33.00', 参加制限記録 = '   45.00' WHERE 競技順 = 1")
         For i As Integer = 1 To 8
             Meet.AddEntry(i, If(i Mod 2 = 0, "A", "B"), "50m", "自由形", "   3" & (9 - i) & ".00")
         Next
@@ -52,6 +52,29 @@ Public Class ResultsTests
                    Assert.Equal("1", form.組数字.Text)
                    form.閉じる.PerformClick()
                    Assert.True(App.Shown(Of F_メインメニュー)())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub 短く打った制限内のタイムは変換して聞かずに入れ_参加制限記録を超えるタイムはオープン参加にするか聞く()
+        Ui.Run(Sub()
+                   Dim form = OpenResults()
+                   Ui.Messages.Clear()
+                   Hands.Type(form.Lap, 2, 58, "33.5")
+                   Assert.Empty(Ui.Messages)
+                   Assert.Equal("   33.50", form.スタートリスト.Controls(2).Controls("ゴールタイム2").Text)
+                   Hands.Type(form.Lap, 0, 58, "46.0")
+                   Assert.Contains("参加制限記録をオーバー", Ui.Messages.Single())
+                   Assert.Equal("OPEN", form.スタートリスト.Controls(0).Controls("事由2").Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub 結果入力の表は行を離れると保存する()
+        Ui.Run(Sub()
+                   Dim form = OpenResults()
+                   Hands.Type(form.Lap, 2, 58, "30.5")
+                   Assert.Equal("   30.50,,○,○", Row(8))
                End Sub)
     End Sub
 

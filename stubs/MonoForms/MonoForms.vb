@@ -103,6 +103,7 @@ Public Class DataGridView
     ''' puts the current cell back on the last row: the grid does not follow the position meanwhile.
     ''' </summary>
     Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+        leaving = rowIndex >= 0 AndAlso CurrentCellAddress.Y >= 0 AndAlso rowIndex <> CurrentCellAddress.Y
         If rowIndex < 0 OrElse rowIndex <> NewRowIndex OrElse Table Is Nothing Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         Dim manager = CType(BindingContext(DataSource, DataMember), CurrencyManager)
         Dim follow = CType([Delegate].CreateDelegate(GetType(EventHandler), Me, GetType(System.Windows.Forms.DataGridView).GetMethod("OnListPositionChanged", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)), EventHandler)
@@ -113,6 +114,17 @@ Public Class DataGridView
             AddHandler manager.PositionChanged, follow
         End Try
     End Function
+
+    Private leaving As Boolean
+
+    ''' <summary>Mono never raises RowValidating and RowValidated: they are raised for a row that is left for another, after its RowLeave, as on .NET.</summary>
+    Protected Overrides Sub OnRowLeave(e As DataGridViewCellEventArgs)
+        MyBase.OnRowLeave(e)
+        If Not leaving Then Return
+        leaving = False
+        OnRowValidating(New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex))
+        OnRowValidated(e)
+    End Sub
 
     ''' <summary>
     ''' Typing in the new row adds a row to the table, which the grid shows in its place, with
@@ -142,10 +154,17 @@ Public Class DataGridView
     ''' <summary>
     ''' Mono raises CellValidated before it stores the cell's new value, so a handler that reads or
     ''' rewrites the value is undone: CellValidated is raised once the value is stored, as on .NET.
+    ''' Mono also stores the value in a row that is not in edit, so the table takes the typed value
+    ''' at once: the row is in edit until CellValidated has run, as .NET's row edit holds it, and
+    ''' takes the value with what CellValidated makes of it.
     ''' </summary>
     Protected Overrides Sub OnCellValidated(e As DataGridViewCellEventArgs)
         validated = e
+        rowEdit = If(Table Is Nothing OrElse e.RowIndex >= Table.Count, Nothing, Table(e.RowIndex))
+        If rowEdit IsNot Nothing Then rowEdit.BeginEdit()
     End Sub
+
+    Private rowEdit As DataRowView
 
     Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
         If validated IsNot Nothing Then
@@ -153,6 +172,8 @@ Public Class DataGridView
             validated = Nothing
             MyBase.OnCellValidated(stored)
         End If
+        If rowEdit IsNot Nothing Then rowEdit.EndEdit()
+        rowEdit = Nothing
         MyBase.OnCellEndEdit(e)
     End Sub
 
