@@ -1,5 +1,5 @@
-' The program's DataGridView, DateTimePicker, Label and Process are those of stubs/MonoForms, which stand
-' in for .NET's behaviour where Mono 6.8 differs (see stubs/MonoForms/MonoForms.vb).
+' The program's DataGridView, DateTimePicker, Label, Button and Process are those of stubs/MonoForms, which
+' stand in for .NET's behaviour where Mono 6.8 differs (see stubs/MonoForms/MonoForms.vb).
 Namespace Global.System.Windows.Forms
 
     Friend Class DataGridView
@@ -12,6 +12,10 @@ Namespace Global.System.Windows.Forms
 
     Friend Class Label
         Inherits Global.MonoForms.Label
+    End Class
+
+    Friend Class Button
+        Inherits Global.MonoForms.Button
     End Class
 End Namespace
 

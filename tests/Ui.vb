@@ -95,9 +95,9 @@ Public Module Ui
                 Dim dialog As Object = Field(f, "owner")
                 If Answers.Count > 0 AndAlso TypeOf Answers.Peek() Is String Then
                     CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = CStr(Answers.Dequeue())
-                    CType(Field(dialog, "openSaveButton"), Button).PerformClick()
+                    CType(Field(dialog, "openSaveButton"), IButtonControl).PerformClick()
                 Else
-                    CType(Field(dialog, "cancelButton"), Button).PerformClick()
+                    CType(Field(dialog, "cancelButton"), IButtonControl).PerformClick()
                 End If
             End If
         Next

@@ -29,13 +29,52 @@ Public Class DateTimePicker
     End Property
 End Class
 
-''' <summary>A Label that draws a line taller than itself, clipped, as on .NET (Mono's draws only lines that fit whole, so the projector's 120-point counts and times showed nothing).</summary>
+''' <summary>
+''' A Label that draws a line taller than itself, clipped, as on .NET (Mono's draws only lines that
+''' fit whole, so the projector's 120-point counts and times showed nothing). Its text keeps .NET's
+''' margins where it has room for them: .NET draws a Label's text with TextRenderer, which leaves a
+''' sixth of the font's height free on the left and one and a half times that on the right; Mono
+''' leaves none, so the projector's right-aligned times ran under the next lane's label. The fonts
+''' here are wider than Windows', so a text that would not fit in one line with the margins keeps
+''' none, as before.
+''' </summary>
 Public Class Label
     Inherits System.Windows.Forms.Label
 
     Public Sub New()
         Dim format = CType(GetType(System.Windows.Forms.Label).GetField("string_format", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Me), Drawing.StringFormat)
         format.FormatFlags = format.FormatFlags And Not Drawing.StringFormatFlags.LineLimit
+    End Sub
+
+    Private Sub KeepMargins()
+        Dim overhang As Double = Font.Height / 6
+        Dim margins As New Padding(CInt(Math.Ceiling(overhang)), 0, CInt(Math.Ceiling(overhang * 1.5)), 0)
+        Padding = If(Not AutoSize AndAlso TextRenderer.MeasureText(Text, Font).Width + margins.Horizontal <= Width, margins, Padding.Empty)
+    End Sub
+
+    Protected Overrides Sub OnTextChanged(e As EventArgs)
+        KeepMargins()
+        MyBase.OnTextChanged(e)
+    End Sub
+
+    Protected Overrides Sub OnFontChanged(e As EventArgs)
+        KeepMargins()
+        MyBase.OnFontChanged(e)
+    End Sub
+
+    Protected Overrides Sub OnSizeChanged(e As EventArgs)
+        KeepMargins()
+        MyBase.OnSizeChanged(e)
+    End Sub
+End Class
+
+''' <summary>A Button that draws a line taller than its text area, clipped, as on .NET (Mono's draws only lines that fit whole, so the heat buttons' ◀ and ▶, drawn from a font with a taller line, showed nothing).</summary>
+Public Class Button
+    Inherits System.Windows.Forms.Button
+
+    Public Sub New()
+        Dim flags As Reflection.FieldInfo = GetType(ButtonBase).GetField("text_format_flags", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        flags.SetValue(Me, CType(flags.GetValue(Me), TextFormatFlags) And Not TextFormatFlags.TextBoxControl)
     End Sub
 End Class
 
@@ -128,10 +167,14 @@ Public Class DataGridView
 
     ''' <summary>
     ''' Typing in the new row adds a row to the table, which the grid shows in its place, with
-    ''' DefaultValuesNeeded and UserAddedRow raised for it, as on .NET.
+    ''' DefaultValuesNeeded and UserAddedRow raised for it, as on .NET. The edit begins once
+    ''' UserAddedRow has run (Mono would begin it, with the key typed, as the current cell moves onto
+    ''' the added row); a handler that takes the row off again leaves the grid on its new row, with
+    ''' Mono's current cell address put right, and no edit.
     ''' </summary>
     Public Overrides Function BeginEdit(selectAll As Boolean) As Boolean
-        If adding OrElse CurrentCell Is Nothing OrElse CurrentCell.RowIndex <> NewRowIndex OrElse Table Is Nothing Then Return MyBase.BeginEdit(selectAll)
+        If adding Then Return False
+        If CurrentCell Is Nothing OrElse CurrentCell.RowIndex <> NewRowIndex OrElse Table Is Nothing Then Return MyBase.BeginEdit(selectAll)
         adding = True
         Try
             Dim column As Integer = CurrentCell.ColumnIndex
@@ -144,7 +187,10 @@ Public Class DataGridView
             If Not MyBase.SetCurrentCellAddressCore(column, index, True, False, False) Then Return False
             Dim handler = TryCast(Events(GetType(System.Windows.Forms.DataGridView).GetField("UserAddedRowEvent", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)), DataGridViewRowEventHandler)
             If handler IsNot Nothing Then handler(Me, args)
-            If added.RowState = DataRowState.Detached Then Return False
+            If added.RowState = DataRowState.Detached Then
+                MyBase.SetCurrentCellAddressCore(column, NewRowIndex, True, False, False)
+                Return False
+            End If
         Finally
             adding = False
         End Try
