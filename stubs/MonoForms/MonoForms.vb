@@ -156,6 +156,15 @@ Public Class DataGridView
 
     Private leaving As Boolean
 
+    ''' <summary>Mono never raises RowValidating and RowValidated: they are raised for a row that is left for another, after its RowLeave, as on .NET.</summary>
+    Protected Overrides Sub OnRowLeave(e As DataGridViewCellEventArgs)
+        MyBase.OnRowLeave(e)
+        If Not leaving Then Return
+        leaving = False
+        OnRowValidating(New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex))
+        OnRowValidated(e)
+    End Sub
+
     ''' <summary>
     ''' Once an edit is ended by a button or Escape, Mono leaves the focus nowhere, and its click on a
     ''' cell then makes the grid the active control without giving it the focus, so typing went
@@ -164,15 +173,6 @@ Public Class DataGridView
     Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
         If Not ContainsFocus Then Focus()
         MyBase.OnMouseDown(e)
-    End Sub
-
-    ''' <summary>Mono never raises RowValidating and RowValidated: they are raised for a row that is left for another, after its RowLeave, as on .NET.</summary>
-    Protected Overrides Sub OnRowLeave(e As DataGridViewCellEventArgs)
-        MyBase.OnRowLeave(e)
-        If Not leaving Then Return
-        leaving = False
-        OnRowValidating(New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex))
-        OnRowValidated(e)
     End Sub
 
     ''' <summary>
