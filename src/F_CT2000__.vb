@@ -174,6 +174,7 @@ Public Class F_CT2000取込
             Try
                 Dim sData As String
                 Dim sDataJikanShapeUp As String
+                Do
                 sDataJikanShapeUp = ""
                 ' ReadTo blocks until a CR arrives and drops the CR. A message split across two
                 ' events is still read as one line.
@@ -207,6 +208,7 @@ Public Class F_CT2000取込
                 ' returns, including its database save.
                 Me.Invoke(New Delegate_RcvDataToTextBox( _
                     AddressOf RcvDataToTextBox), sDataJikanShapeUp)
+                Loop While Me.SerialPort1.IsOpen AndAlso Me.SerialPort1.BytesToRead > 0
 
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -250,6 +252,7 @@ Public Class F_CT2000取込
             ' A channel message must come before a time, so that CH is 1 to 10. The rows are
             ' loaded ORDER BY CH, so channel n is taken to be row n-1.
             Cnt = Lap.Rows(CH - 1).Cells(1).Value
+            If Cnt + 2 >= Lap.ColumnCount Then Exit Sub
             Lap.Rows(CH - 1).Cells(1).Value = Cnt + 1
 
             ' Column 0 is CH, column 1 is カウンタ, and columns 2 to 31 are Lap1 to Lap30. With Cnt =
@@ -523,9 +526,9 @@ Public Class F_CT2000取込
         Lap.SuspendLayout() '描画を一時停止
         For Each cell As DataGridViewCell In Lap.SelectedCells
             If Not cell.ReadOnly Then
-                ' Nothing is assigned, so the bound column receives DBNull. CellValidated then
-                ' resets カウンタ to 0.
-                cell.Value = Nothing
+                ' Nothing is assigned, so the bound column receives DBNull. カウンタ is set to 0
+                ' instead.
+                cell.Value = If(Lap.Columns(cell.ColumnIndex).Name = "カウンタ", CObj(0), Nothing)
             End If
         Next
         Lap.ResumeLayout() '再開

@@ -1,7 +1,7 @@
 ' Stand-in for System.IO.Ports.SerialPort, with the members that the CT2000 screen calls. Mono's own
 ' never raises DataReceived, and cannot open a pseudo-terminal, the only kind of port this machine
 ' offers (the CT2000 stand-in makes one). This one reads the port's device file and raises
-' DataReceived, on a thread of its own, for each line that comes in.
+' DataReceived, on a thread of its own, when data comes in.
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Text
@@ -84,25 +84,22 @@ Namespace Global.System.IO.Ports
             End Try
         End Sub
 
-        ''' <summary>One DataReceived at a time, while a whole line is unread (the screen reads line by line).</summary>
+        ''' <summary>One DataReceived at a time, once data has come in: what comes in together raises it once, as on a real port.</summary>
         Private Sub Raise(opened As FileStream)
             Do While port Is opened
                 arrived.WaitOne()
-                Dim unread As Integer = Lines()
-                Do While port Is opened AndAlso unread > 0
-                    RaiseEvent DataReceived(Me, New SerialDataReceivedEventArgs)
-                    Dim left As Integer = Lines()
-                    If left >= unread Then Exit Do
-                    unread = left
-                Loop
+                If port Is opened AndAlso BytesToRead > 0 Then RaiseEvent DataReceived(Me, New SerialDataReceivedEventArgs)
             Loop
         End Sub
 
-        Private Function Lines() As Integer
-            SyncLock received
-                Return received.ToString().Count(Function(c) c = vbCr)
-            End SyncLock
-        End Function
+        ''' <summary>The bytes received and not yet read.</summary>
+        Public ReadOnly Property BytesToRead As Integer
+            Get
+                SyncLock received
+                    Return Encoding.GetByteCount(received.ToString())
+                End SyncLock
+            End Get
+        End Property
 
         ''' <summary>The text up to the value, which is read and dropped; waits until the value comes in.</summary>
         Public Function ReadTo(value As String) As String
