@@ -62,8 +62,7 @@ Public Class F_競技順
 
         'ソート禁止
         For Each column As DataGridViewColumn In 競技順.Columns
-            ' Sorting stays off so that a grid row index is also the index of the same row in
-            ' Table. The field handlers call Table.Rows(CurrentCell.RowIndex) on that basis.
+            ' Sorting stays off, so the grid keeps the 競技順 order of the SELECT.
             column.SortMode = DataGridViewColumnSortMode.NotSortable
         Next
 
@@ -114,9 +113,11 @@ Public Class F_競技順
             classname(suu) = dr2("クラス区分名")
         Loop
         'フォームを開いて最初に表示するクラス
-        classshokino = classno(1)
-        ' The first class in クラス番号 order becomes the default for new rows and for an empty form.
-        classshokiname = classname(1)
+        If suu > 0 Then
+            classshokino = classno(1)
+            ' The first class in クラス番号 order becomes the default for new rows and for an empty form.
+            classshokiname = classname(1)
+        End If
         classsuu = suu
 
         'DataReaderを閉じる(QueryだったらDataTableに格納する)
@@ -418,7 +419,7 @@ Public Class F_競技順
 
     ''' <summary>
     ''' The formatted text goes into column 6 of the current grid row, and the edit is ended on the
-    ''' Table row at the same index.
+    ''' Table row bound to that grid row.
     ''' </summary>
     Private Sub 大会記録_LostFocus(sender As Object, e As System.EventArgs) Handles 大会記録.LostFocus
         Dim str As String
@@ -431,7 +432,7 @@ Public Class F_競技順
         y = 競技順.CurrentCell.RowIndex
 
         競技順.Rows(y).Cells(6).Value = 大会記録.Text
-        Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+        CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
 
     End Sub
 
@@ -455,7 +456,7 @@ Public Class F_競技順
         y = 競技順.CurrentCell.RowIndex
 
         競技順.Rows(y).Cells(7).Value = 参加制限記録.Text
-        Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+        CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
     End Sub
 
     Private Sub 参加制限記録_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 参加制限記録.KeyDown
@@ -475,7 +476,7 @@ Public Class F_競技順
         y = 競技順.CurrentCell.RowIndex
 
         競技順.Rows(y).Cells(8).Value = 制限突破記録.Text
-        Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+        CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
     End Sub
 
     Private Sub 制限突破記録_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 制限突破記録.KeyDown
@@ -547,7 +548,7 @@ Public Class F_競技順
 
             競技順.Rows(y).Cells(1).Value = 予選決勝コンボ.Text
             Try
-                Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+                CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
             Catch ex As Exception
             End Try
         End If
@@ -562,7 +563,7 @@ Public Class F_競技順
 
             競技順.Rows(y).Cells(3).Value = 距離コンボ.Text
             Try
-                Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+                CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
             Catch ex As Exception
             End Try
         End If
@@ -578,7 +579,7 @@ Public Class F_競技順
 
             競技順.Rows(y).Cells(4).Value = 種目コンボ.Text
             Try
-                Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+                CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
             Catch ex As Exception
             End Try
         End If
@@ -592,7 +593,7 @@ Public Class F_競技順
 
             競技順.Rows(y).Cells(9).Value = 順序コンボ.Text
             Try
-                Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+                CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
             Catch ex As Exception
             End Try
         End If
@@ -612,7 +613,7 @@ Public Class F_競技順
 
             競技順.Rows(y).Cells(2).Value = クラス番号コンボ.SelectedValue.ToString
             Try
-                Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+                CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
             Catch ex As Exception
             End Try
         End If
@@ -631,7 +632,7 @@ Public Class F_競技順
 
             競技順.Rows(y).Cells(10).Value = 得点コンボ.SelectedValue.ToString
             Try
-                Table.Rows(競技順.CurrentCell.RowIndex).EndEdit()
+                CType(競技順.Rows(y).DataBoundItem, DataRowView).Row.EndEdit()
             Catch ex As Exception
             End Try
         End If
@@ -649,7 +650,7 @@ Public Class F_競技順
             If f = True Then
                 With 競技順
                     予選決勝コンボ.SelectedValue = "予選"
-                    クラス番号コンボ.SelectedValue = classshokiname
+                    クラス番号コンボ.SelectedValue = classshokino
                     距離コンボ.Text = "25m"
                     種目コンボ.SelectedValue = "自由形"
                     順序コンボ.SelectedValue = "昇順"
@@ -985,7 +986,7 @@ Public Class F_競技順
         ' largest 識別番号. With 競技順 1, 2, 3 and 識別番号 5, 9, 7 the new row gets 4 and 10; in an empty
         ' grid both start at 1.
         For i As Integer = 0 To rowcnt - 1
-            If 競技順.Rows(i).Cells(0).Value > id Then
+            If Not IsDBNull(競技順.Rows(i).Cells(0).Value) AndAlso 競技順.Rows(i).Cells(0).Value > id Then
                 id = 競技順.Rows(i).Cells(0).Value
             End If
             If 競技順.Rows(i).Cells(11).Value > sou Then
