@@ -121,6 +121,9 @@ Partial Public Class F_結果入力
             Case Is >= 27
                 'IME OFF
                 Lap.ImeMode = ImeMode.Disable
+            Case Else
+                'IME 制御なし
+                Lap.ImeMode = ImeMode.NoControl
         End Select
 
     End Sub
