@@ -87,6 +87,7 @@ Public Class F_順位集計
         builder = New OleDbCommandBuilder(Adapter)
 
         cn.Open()
+        Try
 
         '得点が入っている得点番号を取得し、次の処理には得点入ってない場合だけ、得点番号を更新するためのもの
         Dim ii As Integer = 1
@@ -203,7 +204,7 @@ Public Class F_順位集計
         Table.Clear()
         ' This sorts ゴールタイム as text, so the order follows time only while all times share one
         ' fixed-width format.
-        SQL.CommandText = "Select * FROM T_エントリー情報 WHERE (IsNull(事由) Or (事由<>'OPEN' And 事由<>'失格' And 事由<>'失格1' And 事由<>'失格2' And 事由<>'失格3' And 事由<>'失格4' And 事由<>'棄権' And 事由<>'対象外')) And ゴールタイム IS NOT NULL And ゴールタイム <> '' And ゴールタイム  And プログラムNo=" & x & "  ORDER BY ゴールタイム"
+        SQL.CommandText = "Select * FROM T_エントリー情報 WHERE (IsNull(事由) Or (事由<>'OPEN' And 事由<>'失格' And 事由<>'失格1' And 事由<>'失格2' And 事由<>'失格3' And 事由<>'失格4' And 事由<>'棄権' And 事由<>'対象外')) And ゴールタイム IS NOT NULL And ゴールタイム <> '' And プログラムNo=" & x & "  ORDER BY ゴールタイム"
         Adapter = New OleDbDataAdapter(SQL)
         Adapter.Fill(Table)
 
@@ -240,7 +241,9 @@ Public Class F_順位集計
         Next
 
 999:
-        cn.Close()
-        Table.Clear()
+        Finally
+            cn.Close()
+            Table.Clear()
+        End Try
     End Sub
 End Class
