@@ -218,6 +218,8 @@ Public Class F_決勝班組
 
         Catch ex As Exception
             cn.Close()
+            MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         Me.Close()
         Dim FN As F_メインメニュー = New F_メインメニュー
@@ -441,7 +443,7 @@ Public Class F_決勝班組
                 End If
                 ENTIME(j) = READ.Item("フリガナ")
 
-                If READ.Item("所属") Is DBNull.Value Or READ.Item("所属") = "" Then
+                If READ.Item("所属") Is DBNull.Value OrElse READ.Item("所属") = "" Then
                     SUB2(j) = ""
                 Else
                     SUB2(j) = READ.Item("所属")
@@ -658,6 +660,8 @@ Public Class F_決勝班組
                     Table2.Rows(lane - 1).Item("フリガナ") = ENTIME(kukan)
                     If ASIGN(kukan) <> 0 Then
                         Table2.Rows(lane - 1).Item("学年") = ASIGN(kukan)
+                    Else
+                        Table2.Rows(lane - 1).Item("学年") = DBNull.Value
                     End If
                     If SUB2(kukan) = "" Then
                         Table2.Rows(lane - 1).Item("所属") = ""
@@ -690,11 +694,11 @@ Public Class F_決勝班組
             Next
             'データベースの更新
             For Each dr As DataRow In Table2.Rows
-                ' Every row of the final is rewritten, including the blank ones. A null 学年 leaves
-                ' the stored value as it is.
+                ' Every row of the final is rewritten, including the blank ones. A null 学年 is
+                ' written as NULL.
                 If IsDBNull(dr("学年")) Then
                     SQL.CommandText = "UPDATE T_エントリー情報 Set 氏名 = ?" &
-                            ",フリガナ = ?,レーン = " &
+                            ",フリガナ = ?,学年 = NULL,レーン = " &
                             dr("レーン") & ",所属 = ?,エントリータイム = ?" &
                             ",事由 = ?" &
                             " WHERE エントリー番号 = " & dr("エントリー番号", DataRowVersion.Original)

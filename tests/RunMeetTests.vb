@@ -90,12 +90,14 @@ Public Class RunMeetTests
                    For i As Integer = 1 To 8
                        Goal(i, "   3" & i & ".00", If(i = 2, "失格", ""))
                    Next
+                   App.Execute("UPDATE T_エントリー情報 SET 学年 = NULL WHERE エントリー番号 > 1")
+                   App.Execute("UPDATE T_エントリー情報 SET 学年 = 2 WHERE プログラムNo = 2")
                    App.Screen(Of F_メインメニュー)().決勝班組.PerformClick()
                    Dim form = App.Screen(Of F_決勝班組)()
                    form.競技リスト.Items(0).Selected = True
                    form.決勝班組.PerformClick()
-                   Dim final = App.Rows("SELECT 氏名, レーン, エントリータイム FROM T_エントリー情報 WHERE プログラムNo = 2 ORDER BY レーン")
-                   Assert.Equal({"選手6:1:   36.00", "選手4:2:   34.00", "選手1:3:   31.00", "選手3:4:   33.00", "選手5:5:   35.00", "選手7:6:   37.00"}, final.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & ":" & r(1) & ":" & r(2)).ToArray())
+                   Dim final = App.Rows("SELECT 氏名, レーン, エントリータイム, 学年 FROM T_エントリー情報 WHERE プログラムNo = 2 ORDER BY レーン")
+                   Assert.Equal({"選手6:1:   36.00:", "選手4:2:   34.00:", "選手1:3:   31.00:3", "選手3:4:   33.00:", "選手5:5:   35.00:", "選手7:6:   37.00:"}, final.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & ":" & r(1) & ":" & r(2) & ":" & r(3)).ToArray())
                End Sub)
     End Sub
 
