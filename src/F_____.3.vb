@@ -97,6 +97,7 @@ Public Class F_大会選択
     End Sub
 
     Private Sub 大会選択_Click(sender As Object, e As EventArgs) Handles 大会選択.Click
+        cn.Close()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & taikaipath
         SQL = cn.CreateCommand
         SQL2 = cn.CreateCommand
@@ -164,6 +165,7 @@ Public Class F_大会選択
 
     Private Sub 大会リスト_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles 大会リスト.MouseDoubleClick
         If 大会リスト.SelectedItem = "" Then Exit Sub
+        cn.Close()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & taikaipath
         SQL = cn.CreateCommand
         SQL2 = cn.CreateCommand
@@ -284,9 +286,9 @@ n1:
             ' Here + binds tighter than &, so num + 1 is added before joining. For num = 3 this
             ' builds "SWIMDATA04.mdb". The leading zero keeps every name at 14 characters.
             NewFileName = "SWIMDATA" & "0" & num + 1 & ".mdb"
-        ElseIf num >= 9 AndAlso num < 100 Then
+        ElseIf num >= 9 AndAlso num < 99 Then
             NewFileName = "SWIMDATA" & num + 1 & ".mdb"
-        ElseIf num >= 100 Then
+        ElseIf num >= 99 Then
             MessageBox.Show("大会ファイルは同一フォルダに99個までしか保存できません。" & vbNewLine & "別のフォルダにパスを設定するか，不要な大会ファイルを削除してから新規作成を行ってください。",
         "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -300,8 +302,8 @@ n1:
         Dim cn_new As New OleDbConnection
         Dim SQLnew As OleDbCommand
         Dim DRnew As OleDb.OleDbDataReader
-        taikaipath = フォルダパス.Text & "\" & NewFileName
-        cn_new.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & taikaipath
+        Dim newpath As String = フォルダパス.Text & "\" & NewFileName
+        cn_new.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & newpath
         SQLnew = cn_new.CreateCommand
         cn_new.Open()
         ' OLE DB binds ? placeholders by position, not name. The two parameters fill 実施初日 and
@@ -327,7 +329,7 @@ n1:
         ressnc = MessageBox.Show("削除した場合，大会ファイルを復元することはできません。よろしいですか？",
         "削除の確認", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
         If ressnc = DialogResult.OK Then
-            ' This deletes the file most recently chosen or created, which taikaipath holds.
+            ' This deletes the file most recently chosen, which taikaipath holds.
             File.Delete(taikaipath)
             MessageBox.Show("削除しました。", "大会ファイル削除", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()

@@ -58,12 +58,13 @@ Public Class MeetSelectionTests
                    Dim selection = App.StartAsTrial()
                    selection.新規大会作成.PerformClick()
                    selection.大会リスト.SelectedIndex = 0
+                   selection.新規大会作成.PerformClick()
                    Ui.Answers.Enqueue(DialogResult.Cancel)
                    selection.大会削除.PerformClick()
                    Assert.True(File.Exists(Path.Combine(App.Folder, "SWIMDATA01.mdb")))
                    selection.大会削除.PerformClick()
                    Assert.False(File.Exists(Path.Combine(App.Folder, "SWIMDATA01.mdb")))
-                   Assert.Empty(App.Screen(Of F_大会選択)().大会リスト.Items)
+                   Assert.StartsWith("SWIMDATA02.mdb", Assert.Single(App.Screen(Of F_大会選択)().大会リスト.Items.Cast(Of String)()))
                End Sub)
     End Sub
 
