@@ -35,32 +35,32 @@ Partial Public Class F_結果入力
                     Dim state = dr.RowState
                     If state = DataRowState.Modified Then '行の状態が変化した行
                         If IsDBNull(dr.Item("学年")) Then
-                            SQL.CommandText = "UPDATE T_エントリー情報 Set 氏名 = '" & dr.Item("氏名") & "',学年 = NULL " _
-                                    & ",所属 = '" & dr.Item("所属") & "',組 = " & dr.Item("組") & ",レーン = " & dr.Item("レーン") & ",ゴールタイム = '" & dr.Item("ゴールタイム") _
-                                    & "',途中正式時間 = '" & dr.Item("途中正式時間") & "',事由 = '" & dr.Item("事由") & "',大会新 = '" & dr.Item("大会新") & "',一泳大会新 = '" & dr.Item("一泳大会新") _
-                                    & "',制限突破 = '" & dr.Item("制限突破") & "',Lap25m = '" & dr.Item("Lap25m") & "',Lap50m = '" & dr.Item("Lap50m") & "',Lap75m = '" & dr.Item("Lap75m") _
-                                    & "',Lap100m = '" & dr.Item("Lap100m") & "',Lap150m = '" & dr.Item("Lap150m") & "',Lap200m = '" & dr.Item("Lap200m") & "',Lap250m = '" & dr.Item("Lap250m") _
-                                    & "',Lap300m = '" & dr.Item("Lap300m") & "',Lap350m = '" & dr.Item("Lap350m") & "',Lap400m = '" & dr.Item("Lap400m") & "',Lap450m = '" & dr.Item("Lap450m") _
-                                    & "',Lap500m = '" & dr.Item("Lap500m") & "',Lap550m = '" & dr.Item("Lap550m") & "',Lap600m = '" & dr.Item("Lap600m") & "',Lap650m = '" & dr.Item("Lap650m") _
-                                    & "',Lap700m = '" & dr.Item("Lap700m") & "',Lap750m = '" & dr.Item("Lap750m") & "',Lap800m = '" & dr.Item("Lap800m") & "',Lap850m = '" & dr.Item("Lap850m") _
-                                    & "',Lap900m = '" & dr.Item("Lap900m") & "',Lap950m = '" & dr.Item("Lap950m") & "',Lap1000m = '" & dr.Item("Lap1000m") & "',Lap1050m = '" & dr.Item("Lap1050m") _
-                                    & "',Lap1100m = '" & dr.Item("Lap1100m") & "',Lap1150m = '" & dr.Item("Lap1150m") & "',Lap1200m = '" & dr.Item("Lap1200m") & "',Lap1250m = '" & dr.Item("Lap1250m") _
-                                    & "',Lap1300m = '" & dr.Item("Lap1300m") & "',Lap1350m = '" & dr.Item("Lap1350m") & "',Lap1400m = '" & dr.Item("Lap1400m") _
-                                    & "',Lap1450m = '" & dr.Item("Lap1450m") & "' WHERE エントリー番号 = " & dr.Item("エントリー番号", DataRowVersion.Original)
+                            SQL.CommandText = "UPDATE T_エントリー情報 Set 氏名 = '" & クォート処理(dr.Item("氏名")) & "',学年 = NULL " _
+                                    & ",所属 = '" & クォート処理(dr.Item("所属")) & "',組 = " & dr.Item("組") & ",レーン = " & dr.Item("レーン") & ",ゴールタイム = '" & クォート処理(dr.Item("ゴールタイム")) _
+                                    & "',途中正式時間 = '" & クォート処理(dr.Item("途中正式時間")) & "',事由 = '" & クォート処理(dr.Item("事由")) & "',大会新 = '" & クォート処理(dr.Item("大会新")) & "',一泳大会新 = '" & クォート処理(dr.Item("一泳大会新")) _
+                                    & "',制限突破 = '" & クォート処理(dr.Item("制限突破")) & "',Lap25m = '" & クォート処理(dr.Item("Lap25m")) & "',Lap50m = '" & クォート処理(dr.Item("Lap50m")) & "',Lap75m = '" & クォート処理(dr.Item("Lap75m")) _
+                                    & "',Lap100m = '" & クォート処理(dr.Item("Lap100m")) & "',Lap150m = '" & クォート処理(dr.Item("Lap150m")) & "',Lap200m = '" & クォート処理(dr.Item("Lap200m")) & "',Lap250m = '" & クォート処理(dr.Item("Lap250m")) _
+                                    & "',Lap300m = '" & クォート処理(dr.Item("Lap300m")) & "',Lap350m = '" & クォート処理(dr.Item("Lap350m")) & "',Lap400m = '" & クォート処理(dr.Item("Lap400m")) & "',Lap450m = '" & クォート処理(dr.Item("Lap450m")) _
+                                    & "',Lap500m = '" & クォート処理(dr.Item("Lap500m")) & "',Lap550m = '" & クォート処理(dr.Item("Lap550m")) & "',Lap600m = '" & クォート処理(dr.Item("Lap600m")) & "',Lap650m = '" & クォート処理(dr.Item("Lap650m")) _
+                                    & "',Lap700m = '" & クォート処理(dr.Item("Lap700m")) & "',Lap750m = '" & クォート処理(dr.Item("Lap750m")) & "',Lap800m = '" & クォート処理(dr.Item("Lap800m")) & "',Lap850m = '" & クォート処理(dr.Item("Lap850m")) _
+                                    & "',Lap900m = '" & クォート処理(dr.Item("Lap900m")) & "',Lap950m = '" & クォート処理(dr.Item("Lap950m")) & "',Lap1000m = '" & クォート処理(dr.Item("Lap1000m")) & "',Lap1050m = '" & クォート処理(dr.Item("Lap1050m")) _
+                                    & "',Lap1100m = '" & クォート処理(dr.Item("Lap1100m")) & "',Lap1150m = '" & クォート処理(dr.Item("Lap1150m")) & "',Lap1200m = '" & クォート処理(dr.Item("Lap1200m")) & "',Lap1250m = '" & クォート処理(dr.Item("Lap1250m")) _
+                                    & "',Lap1300m = '" & クォート処理(dr.Item("Lap1300m")) & "',Lap1350m = '" & クォート処理(dr.Item("Lap1350m")) & "',Lap1400m = '" & クォート処理(dr.Item("Lap1400m")) _
+                                    & "',Lap1450m = '" & クォート処理(dr.Item("Lap1450m")) & "' WHERE エントリー番号 = " & dr.Item("エントリー番号", DataRowVersion.Original)
 
                         Else
-                            SQL.CommandText = "UPDATE T_エントリー情報 Set 氏名 = '" & dr.Item("氏名") & "',学年 = " & dr.Item("学年") _
-                                & ",所属 = '" & dr.Item("所属") & "',組 = " & dr.Item("組") & ",レーン = " & dr.Item("レーン") & ",ゴールタイム = '" & dr.Item("ゴールタイム") _
-                                & "',途中正式時間 = '" & dr.Item("途中正式時間") & "',事由 = '" & dr.Item("事由") & "',大会新 = '" & dr.Item("大会新") & "',一泳大会新 = '" & dr.Item("一泳大会新") _
-                                & "',制限突破 = '" & dr.Item("制限突破") & "',Lap25m = '" & dr.Item("Lap25m") & "',Lap50m = '" & dr.Item("Lap50m") & "',Lap75m = '" & dr.Item("Lap75m") _
-                                & "',Lap100m = '" & dr.Item("Lap100m") & "',Lap150m = '" & dr.Item("Lap150m") & "',Lap200m = '" & dr.Item("Lap200m") & "',Lap250m = '" & dr.Item("Lap250m") _
-                                & "',Lap300m = '" & dr.Item("Lap300m") & "',Lap350m = '" & dr.Item("Lap350m") & "',Lap400m = '" & dr.Item("Lap400m") & "',Lap450m = '" & dr.Item("Lap450m") _
-                                & "',Lap500m = '" & dr.Item("Lap500m") & "',Lap550m = '" & dr.Item("Lap550m") & "',Lap600m = '" & dr.Item("Lap600m") & "',Lap650m = '" & dr.Item("Lap650m") _
-                                & "',Lap700m = '" & dr.Item("Lap700m") & "',Lap750m = '" & dr.Item("Lap750m") & "',Lap800m = '" & dr.Item("Lap800m") & "',Lap850m = '" & dr.Item("Lap850m") _
-                                & "',Lap900m = '" & dr.Item("Lap900m") & "',Lap950m = '" & dr.Item("Lap950m") & "',Lap1000m = '" & dr.Item("Lap1000m") & "',Lap1050m = '" & dr.Item("Lap1050m") _
-                                & "',Lap1100m = '" & dr.Item("Lap1100m") & "',Lap1150m = '" & dr.Item("Lap1150m") & "',Lap1200m = '" & dr.Item("Lap1200m") & "',Lap1250m = '" & dr.Item("Lap1250m") _
-                                & "',Lap1300m = '" & dr.Item("Lap1300m") & "',Lap1350m = '" & dr.Item("Lap1350m") & "',Lap1400m = '" & dr.Item("Lap1400m") _
-                                & "',Lap1450m = '" & dr.Item("Lap1450m") & "' WHERE エントリー番号 = " & dr.Item("エントリー番号", DataRowVersion.Original)
+                            SQL.CommandText = "UPDATE T_エントリー情報 Set 氏名 = '" & クォート処理(dr.Item("氏名")) & "',学年 = " & dr.Item("学年") _
+                                & ",所属 = '" & クォート処理(dr.Item("所属")) & "',組 = " & dr.Item("組") & ",レーン = " & dr.Item("レーン") & ",ゴールタイム = '" & クォート処理(dr.Item("ゴールタイム")) _
+                                & "',途中正式時間 = '" & クォート処理(dr.Item("途中正式時間")) & "',事由 = '" & クォート処理(dr.Item("事由")) & "',大会新 = '" & クォート処理(dr.Item("大会新")) & "',一泳大会新 = '" & クォート処理(dr.Item("一泳大会新")) _
+                                & "',制限突破 = '" & クォート処理(dr.Item("制限突破")) & "',Lap25m = '" & クォート処理(dr.Item("Lap25m")) & "',Lap50m = '" & クォート処理(dr.Item("Lap50m")) & "',Lap75m = '" & クォート処理(dr.Item("Lap75m")) _
+                                & "',Lap100m = '" & クォート処理(dr.Item("Lap100m")) & "',Lap150m = '" & クォート処理(dr.Item("Lap150m")) & "',Lap200m = '" & クォート処理(dr.Item("Lap200m")) & "',Lap250m = '" & クォート処理(dr.Item("Lap250m")) _
+                                & "',Lap300m = '" & クォート処理(dr.Item("Lap300m")) & "',Lap350m = '" & クォート処理(dr.Item("Lap350m")) & "',Lap400m = '" & クォート処理(dr.Item("Lap400m")) & "',Lap450m = '" & クォート処理(dr.Item("Lap450m")) _
+                                & "',Lap500m = '" & クォート処理(dr.Item("Lap500m")) & "',Lap550m = '" & クォート処理(dr.Item("Lap550m")) & "',Lap600m = '" & クォート処理(dr.Item("Lap600m")) & "',Lap650m = '" & クォート処理(dr.Item("Lap650m")) _
+                                & "',Lap700m = '" & クォート処理(dr.Item("Lap700m")) & "',Lap750m = '" & クォート処理(dr.Item("Lap750m")) & "',Lap800m = '" & クォート処理(dr.Item("Lap800m")) & "',Lap850m = '" & クォート処理(dr.Item("Lap850m")) _
+                                & "',Lap900m = '" & クォート処理(dr.Item("Lap900m")) & "',Lap950m = '" & クォート処理(dr.Item("Lap950m")) & "',Lap1000m = '" & クォート処理(dr.Item("Lap1000m")) & "',Lap1050m = '" & クォート処理(dr.Item("Lap1050m")) _
+                                & "',Lap1100m = '" & クォート処理(dr.Item("Lap1100m")) & "',Lap1150m = '" & クォート処理(dr.Item("Lap1150m")) & "',Lap1200m = '" & クォート処理(dr.Item("Lap1200m")) & "',Lap1250m = '" & クォート処理(dr.Item("Lap1250m")) _
+                                & "',Lap1300m = '" & クォート処理(dr.Item("Lap1300m")) & "',Lap1350m = '" & クォート処理(dr.Item("Lap1350m")) & "',Lap1400m = '" & クォート処理(dr.Item("Lap1400m")) _
+                                & "',Lap1450m = '" & クォート処理(dr.Item("Lap1450m")) & "' WHERE エントリー番号 = " & dr.Item("エントリー番号", DataRowVersion.Original)
                         End If
 
                         cn.Open()
@@ -310,5 +310,9 @@ Partial Public Class F_結果入力
 
         End If
     End Sub
+
+    Private Function クォート処理(ByVal v As Object) As String
+        Return v.ToString().Replace("'", "''")
+    End Function
 
 End Class
