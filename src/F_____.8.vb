@@ -225,6 +225,7 @@ Partial Public Class F_結果入力
             ' copied into parameters.
             SR2 = Table2.NewRow
 
+            Try
             cn.Open()
 
             SQL = cn.CreateCommand
@@ -392,6 +393,10 @@ Partial Public Class F_結果入力
                 Table.Clear()
 
             Next
+
+            Finally
+                cn.Close()
+            End Try
 
         Else
             MessageBox.Show(text:="キャンセルしました。", caption:="キャンセル",
