@@ -36,6 +36,7 @@ Partial Public Class F_結果入力
         CH = 1
         ' The connection stays open across both readers and is closed after all lanes are filled.
         cn.Open()
+        Try
         SQL = cn.CreateCommand
         SQL.CommandText = "SELECT * FROM T_ct2000取り込み" _
         & " ORDER BY CH"
@@ -242,7 +243,9 @@ suivant:
             Next
 
         Next
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
     End Sub
 
