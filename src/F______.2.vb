@@ -17,6 +17,7 @@ Public Class F_競技順印刷
 
         SQL.CommandText = "SELECT * FROM Q_競技順 ORDER BY 競技順"
         Adapter.Fill(Table)
+        cn.Close()
         ' Clear removes the DataSet1 source that the designer binds to Q_競技順BindingSource. The
         ' report then reads only the table filled here.
         ReportViewer1.LocalReport.DataSources.Clear()
