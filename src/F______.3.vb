@@ -27,8 +27,7 @@ Public Class F_クラス設定
         クラス設定.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         '項目の設定
         Dim itemCol As DataGridViewColumn
-        ' Sorting is switched off so that grid row i keeps matching suuji(i), which CellValidating
-        ' relies on.
+        ' Sorting is switched off so that grid row order keeps matching the load order of suuji.
         For Each itemCol In クラス設定.Columns
             'Columnsのソートモードを並べ替え不可にする
             itemCol.SortMode = DataGridViewColumnSortMode.NotSortable
@@ -114,7 +113,7 @@ Public Class F_クラス設定
 
     Private Sub 削除ボタン_Click(sender As Object, e As EventArgs) Handles 削除ボタン.Click
         Try
-            Dim RowNo As Integer
+            Dim RowNo As Integer = -1
             ' MultiSelect is off, so this yields the single selected cell's row.
             For Each cell As DataGridViewCell In クラス設定.SelectedCells
                 RowNo = cell.RowIndex
@@ -174,11 +173,12 @@ Public Class F_クラス設定
                     suujiitiran = suujiitiran & suuji(i).ToString & "，"
                 Next
                 Try
+                    Dim row As DataRow = CType(dgv.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
                     For i = 0 To suujikazu
                         ' A row may keep its own original number. With suuji = {1,2,5}, typing 5
                         ' in row 2 passes, but typing 5 in row 0 is rejected. Non-numeric input
                         ' makes CInt throw, so the check is skipped.
-                        If suuji(i) = CInt(e.FormattedValue.ToString) And Not i = クラス設定.CurrentCell.RowIndex Then
+                        If suuji(i) = CInt(e.FormattedValue.ToString) And Not (row.HasVersion(DataRowVersion.Original) AndAlso suuji(i) = row("クラス番号", DataRowVersion.Original)) Then
                             MessageBox.Show("Form起動時に使用されているクラス番号は入力できません。" & vbCrLf & "下記の番号以外を入力してください。" & vbCrLf & vbCrLf & suujiitiran, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             e.Cancel = True
                             Exit Sub
