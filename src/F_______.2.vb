@@ -23,6 +23,7 @@ Public Class F_招集用紙印刷
         ' The sort fixes the sheet order: by program, then heat, then lane within the heat.
         SQL.CommandText = "SELECT * FROM Q_エントリー情報 ORDER BY プログラムNo,組,レーン"
         Adapter.Fill(Table)
+        cn.Close()
 
         'Reportに接続する
         Me.ReportViewer1.LocalReport.DataSources.Clear()
