@@ -28,6 +28,7 @@ Public Class F_得点結果印刷
         cn.Open()
         SQL.CommandText = "SELECT * FROM Q_総合得点集計表"
         Adapter.Fill(Table)
+        cn.Close()
 
 
         'SQLコマンドを使えるようにする
@@ -37,6 +38,7 @@ Public Class F_得点結果印刷
         cn2.Open()
         SQL2.CommandText = "SELECT * FROM Q_大会情報"
         Adapter2.Fill(Table2)
+        cn2.Close()
 
 
         'Reportに接続する
