@@ -27,6 +27,7 @@ Public Class F_競技結果印刷
         ' 事由 would drop out. Entries with the same 順位 are ordered by goal time.
         SQL.CommandText = "SELECT * FROM Q_エントリー情報 WHERE エントリー種目<>'リレーのみ' And (IsNull(事由) Or 事由<>'対象外' ) ORDER BY 順位,ゴールタイム"
         Adapter.Fill(Table)
+        cn.Close()
 
         SQL2 = cn2.CreateCommand
         Adapter2 = New OleDb.OleDbDataAdapter(SQL2)
@@ -34,6 +35,8 @@ Public Class F_競技結果印刷
         cn2.Open()
         SQL2.CommandText = "SELECT * FROM Q_大会情報"
         Adapter2.Fill(Table2)
+        cn2.Close()
+        cn2.Dispose()
 
         ReportViewer1.LocalReport.DataSources.Clear()
         ' These names must match the dataset names that the chosen report file expects.
@@ -64,6 +67,7 @@ Public Class F_競技結果印刷
         rd = SQL.ExecuteReader()
         rd.Read()          'データがあることは自明
         PrintOption = rd("記録ラップ")
+        If IsDBNull(PrintOption) Then PrintOption = ""
 
         If PrintOption = "1" OrElse PrintOption = "2" Then
             ReportViewer1.LocalReport.ReportEmbeddedResource = "水泳競技大会システム.競技結果12.rdlc"
