@@ -253,6 +253,7 @@ Public Class F_基本情報設定
         Cm = Con.CreateCommand()
 
         Con.Open()
+        Try
 
 
         ' There is no WHERE clause, so every row in T_大会情報 receives these values. Load only ever
@@ -295,7 +296,7 @@ Public Class F_基本情報設定
 
         End If
 
-        Cm.ExecuteNonQuery()
+        If Me.ゼロレーンなし.Checked OrElse Me.ゼロレーンあり.Checked Then Cm.ExecuteNonQuery()
 
 
         ' The numbers 1 to 3 must stay in step with the checks in Load.
@@ -313,7 +314,9 @@ Public Class F_基本情報設定
 
         Cm.ExecuteNonQuery()
 
-        Con.Close()
+        Finally
+            Con.Close()
+        End Try
 
         ' The main menu is hosted inside F_水泳競技大会システム. A Form can only be added to another
         ' control's Controls after TopLevel is set to False.
