@@ -63,6 +63,8 @@ Public Class F_競技開始時刻
             Dim Column As DataRow
             For Each Column In Table.Rows
 
+                If Column.RowState = DataRowState.Added Then Continue For
+
                 ' The command object is reused for every row, so the previous row's parameters
                 ' must be cleared first, or the positions would shift.
                 SQL.Parameters.Clear()
@@ -105,6 +107,16 @@ Public Class F_競技開始時刻
                 ' Rows are matched on 競技順 as loaded. The OLE DB provider binds "?" placeholders by
                 ' position, not by name, so parameters must be added in the order the chosen
                 ' UPDATE lists them: time, then day, then this key last.
+                SQL.Parameters.AddWithValue("@競技順", Column("競技順", DataRowVersion.Original))
+                SQL.ExecuteNonQuery()
+
+                SQL.Parameters.Clear()
+                If IsDBNull(Column("指定開始時刻")) Then
+                    SQL.CommandText = "UPDATE T_競技順 Set 指定開始時刻 = NULL WHERE 競技順 = ?"
+                Else
+                    SQL.CommandText = "UPDATE T_競技順 Set 指定開始時刻 = ? WHERE 競技順 = ?"
+                    SQL.Parameters.AddWithValue("@指定開始時刻", Column("指定開始時刻"))
+                End If
                 SQL.Parameters.AddWithValue("@競技順", Column("競技順", DataRowVersion.Original))
                 SQL.ExecuteNonQuery()
 

@@ -65,6 +65,7 @@ Public Class RunMeetTests
                    Assert.Equal({"09:00", "09:03", "09:16"}, Enumerable.Range(0, 3).Select(Function(i) CDate(form.競技順2(8, i).Value).ToString("HH:mm")).ToArray())
                    form.閉じる.PerformClick()
                    Assert.Equal({"09:00", "09:03", "09:16"}, App.Rows("SELECT CAST(開始時刻 AS TEXT) FROM T_競技順 ORDER BY 競技順").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0)).Substring(11, 5)).ToArray())
+                   Assert.Equal("09:00", CStr(App.Rows("SELECT CAST(指定開始時刻 AS TEXT) FROM T_競技順 WHERE 競技順 = 1").Rows(0)(0)).Substring(11, 5))
                End Sub)
     End Sub
 
