@@ -175,6 +175,7 @@ Public Class F_得点結果
         SQL = cn.CreateCommand()
         SQL.CommandText = "Select * FROM T_総合順位計算順 ORDER BY 計算順"
         cn.Open()
+        Try
         Dim Reader As OleDbDataReader = SQL.ExecuteReader()
         Dim stmpnum(0) As Integer
         Dim stmp(0) As String
@@ -273,31 +274,31 @@ Public Class F_得点結果
             ' keisu is always between 1 and 9, so one case always sets Reader.
             Select Case keisu(count)
                 Case 1
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分=" & ktmp1(count)
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分=" & ktmp1(count) & " ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
                 Case 2
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & ")"
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & ") ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
                 Case 3
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & ")"
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & ") ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
                 Case 4
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & ")"
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & ") ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
                 Case 5
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & ")"
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & ") ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
                 Case 6
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & "," & ktmp6(count) & ")"
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & "," & ktmp6(count) & ") ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
                 Case 7
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & "," & ktmp6(count) & "," & ktmp7(count) & ")"
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & "," & ktmp6(count) & "," & ktmp7(count) & ") ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
                 Case 8
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & "," & ktmp6(count) & "," & ktmp7(count) & "," & ktmp8(count) & ")"
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & "," & ktmp6(count) & "," & ktmp7(count) & "," & ktmp8(count) & ") ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
                 Case 9
-                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & "," & ktmp6(count) & "," & ktmp7(count) & "," & ktmp8(count) & "," & ktmp9(count) & ")"
+                    SQL.CommandText = "SELECT * FROM T_得点表 WHERE クラス区分 IN(" & ktmp1(count) & "," & ktmp2(count) & "," & ktmp3(count) & "," & ktmp4(count) & "," & ktmp5(count) & "," & ktmp6(count) & "," & ktmp7(count) & "," & ktmp8(count) & "," & ktmp9(count) & ") ORDER BY 所属"
                     Reader = SQL.ExecuteReader()
             End Select
             ' Slot i - 1 holds the team currently being totalled. i moves on only when a new 所属
@@ -318,8 +319,7 @@ Public Class F_得点結果
                 ReDim Preserve hachini(i)
 
                 ' Totals merge only when a row's 所属 equals the previous row's, so a team's rows
-                ' must arrive next to each other. A team seen again after another team gets a
-                ' second summary row.
+                ' must arrive next to each other, as ORDER BY 所属 brings them.
                 If dantai(i - 1) = Reader("所属") Then
                     ryoliteki(i - 1) += Reader("得点")
                     ryolirere(i - 1) += Reader("リレー得点")
@@ -371,7 +371,9 @@ Public Class F_得点結果
             ' means no team name matches it unless a team is named that way.
             dantai(0) = "        "
         Next count
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         '得点結果印刷へ
         Dim F_得点結果印刷 As New F_得点結果印刷
         F_得点結果印刷.TopLevel = False
@@ -402,9 +404,14 @@ Public Class F_得点結果
                 End If
             End If
             ' Delete clears the value to DBNull rather than removing the row, so the row is saved
-            ' with that column empty.
+            ' with that column empty. A 計算 column is cleared only once the ones after it are, so
+            ' the filled ones keep no gap.
             If e.KeyCode = Keys.Delete AndAlso 総合順位計算順.CurrentRow.IsNewRow = False Then
-                総合順位計算順.CurrentCell.Value = DBNull.Value
+                If 総合順位計算順.CurrentCell.ColumnIndex > 1 AndAlso 総合順位計算順.CurrentCell.ColumnIndex < 10 AndAlso Not IsDBNull(総合順位計算順.CurrentRow.Cells(総合順位計算順.CurrentCell.ColumnIndex + 1).Value) Then
+                    MessageBox.Show("後ろの計算から順番に削除を行ってください。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Else
+                    総合順位計算順.CurrentCell.Value = DBNull.Value
+                End If
             End If
 
         End If

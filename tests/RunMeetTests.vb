@@ -133,9 +133,11 @@ Public Class RunMeetTests
                    Hands.Type(form.総合順位計算順, row, 0, "1")
                    Hands.Type(form.総合順位計算順, row, 1, "小学生の部")
                    Hands.Type(form.総合順位計算順, row, 2, "1")
+                   Hands.Type(form.総合順位計算順, row, 3, "2")
+                   App.Execute("INSERT INTO T_得点表 VALUES ('A', 2, 5, 0, 0, 0, 0, 1, 0, 0, 0, 0)")
                    form.印刷プレビュー.PerformClick()
-                   Assert.Equal("1,小学生の部,1", String.Join(",", App.Rows("SELECT 計算順, 名称, 計算① FROM T_総合順位計算順").Rows.Cast(Of DataRow)().Single().ItemArray))
-                   Assert.Equal({"1,A,7,0", "1,B,14,0"}, App.Rows("SELECT 計算順, 所属, 得点, リレー得点 FROM T_総合得点集計表 ORDER BY 所属").Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)).ToArray())
+                   Assert.Equal("1,小学生の部,1,2", String.Join(",", App.Rows("SELECT 計算順, 名称, 計算①, 計算② FROM T_総合順位計算順").Rows.Cast(Of DataRow)().Single().ItemArray))
+                   Assert.Equal({"1,A,12,0", "1,B,14,0"}, App.Rows("SELECT 計算順, 所属, 得点, リレー得点 FROM T_総合得点集計表 ORDER BY 所属").Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)).ToArray())
                    Assert.True(App.Shown(Of F_得点結果印刷)())
                End Sub)
     End Sub
