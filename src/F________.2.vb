@@ -21,6 +21,7 @@ Public Class F_プログラム印刷
         ' Rows reach the report already sorted by program number, heat, then lane.
         SQL.CommandText = "SELECT * FROM Q_エントリー情報 ORDER BY プログラムNo,組,レーン"
         Adapter.Fill(Table)
+        cn.Close()
 
         ReportViewer1.LocalReport.DataSources.Clear()
 
