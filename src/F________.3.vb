@@ -32,6 +32,7 @@ Public Class F_制限突破者一覧
         End If
 
         Adapter.Fill(Table)
+        cn.Close()
 
         SQL2 = cn2.CreateCommand
         Adapter2 = New OleDbDataAdapter(SQL2)
@@ -39,6 +40,7 @@ Public Class F_制限突破者一覧
         cn2.Open()
         SQL2.CommandText = "SELECT * FROM Q_大会情報"
         Adapter2.Fill(Table2)
+        cn2.Close()
 
         ' Clearing first prevents a second load from adding duplicate data sources.
         ReportViewer1.LocalReport.DataSources.Clear()
