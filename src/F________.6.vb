@@ -579,8 +579,10 @@ Public Class F_リレーオーダー
 
         cn.Open()
 
-        ' CurrentItem is the start list row that was clicked.
-        SName = スタートリスト.CurrentItem.Controls("所属").Text
+        ' The row of the clicked label is made current, so later entries go to the same team.
+        Dim clicked As Control = CType(sender, Control)
+        スタートリスト.CurrentItemIndex = CType(clicked.Parent, Microsoft.VisualBasic.PowerPacks.DataRepeaterItem).ItemIndex
+        SName = clicked.Text
         ' Unlike 検索, this query does not exclude 事由 = '対象外'.
         SQL3.CommandText =
             "SELECT DISTINCT クラス区分,氏名,所属,学年,第一泳者,第二泳者,第三泳者,第四泳者 FROM T_エントリー情報 WHERE 所属 = ? And クラス区分=" & relayclassno & " And エントリー種目<>'フリーリレー' And エントリー種目<>'メドレーリレー' ORDER BY 所属,学年 DESC;"

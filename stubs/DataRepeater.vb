@@ -9,6 +9,9 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
 
     Public Class DataRepeaterItem
         Inherits Panel
+
+        ''' <summary>The index of the item, which is that of its row, in the DataRepeater.</summary>
+        Public Property ItemIndex As Integer
     End Class
 
     Public Class DataRepeaterItemEventArgs
@@ -105,7 +108,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             items.Clear()
             Dim rows As Integer = If(table Is Nothing, 0, table.DefaultView.Count)
             For i As Integer = 0 To rows - 1
-                Dim item As New DataRepeaterItem With {.Tag = table.DefaultView(i).Row, .Location = New Point(0, i * ItemTemplate.Height), .Size = ItemTemplate.Size, .BackColor = ItemTemplate.BackColor, .Margin = ItemTemplate.Margin}
+                Dim item As New DataRepeaterItem With {.ItemIndex = i, .Tag = table.DefaultView(i).Row, .Location = New Point(0, i * ItemTemplate.Height), .Size = ItemTemplate.Size, .BackColor = ItemTemplate.BackColor, .Margin = ItemTemplate.Margin}
                 For Each template As Control In ItemTemplate.Controls
                     item.Controls.Add(Clone(template))
                 Next
