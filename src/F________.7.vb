@@ -175,9 +175,12 @@ Public Class F_レース時間設定
         cn.Open()                           '接続成功
         ' Updates every row whose 距離 is '25m'. If no such row exists, nothing changes and no error
         ' is raised.
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 25m backstroke on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -190,9 +193,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 背泳ぎ=? WHERE 距離='25m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker2.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 25m breaststroke on leaving, with the same steps and rules as
@@ -206,9 +212,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 平泳ぎ=? WHERE 距離='25m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker3.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 25m butterfly on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -221,9 +230,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET バタフライ=? WHERE 距離='25m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker4.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 50m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -236,9 +248,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='50m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker5.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 50m backstroke on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -251,9 +266,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 背泳ぎ=? WHERE 距離='50m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker6.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 50m breaststroke on leaving, with the same steps and rules as
@@ -267,9 +285,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 平泳ぎ=? WHERE 距離='50m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker7.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 50m butterfly on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -282,9 +303,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET バタフライ=? WHERE 距離='50m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker8.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 100m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -297,9 +321,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker9.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 100m backstroke on leaving, with the same steps and rules as
@@ -313,9 +340,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 背泳ぎ=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker10.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 100m breaststroke on leaving, with the same steps and rules as
@@ -329,9 +359,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 平泳ぎ=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker11.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 100m butterfly on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -344,9 +377,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET バタフライ=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker12.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 100m individual medley on leaving, with the same steps and rules as
@@ -360,9 +396,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 個人メドレー=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker13.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves the 100m (4×25m) free relay on leaving, with the same steps and rules as
@@ -376,9 +415,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET フリーリレー=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker14.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves the 100m (4×25m) medley relay on leaving, with the same steps and rules as
@@ -392,9 +434,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET メドレーリレー=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker15.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 200m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -407,9 +452,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker16.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 200m backstroke on leaving, with the same steps and rules as
@@ -423,9 +471,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 背泳ぎ=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker17.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 200m breaststroke on leaving, with the same steps and rules as
@@ -439,9 +490,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 平泳ぎ=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker18.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 200m butterfly on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -454,9 +508,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET バタフライ=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker19.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 200m individual medley on leaving, with the same steps and rules as
@@ -470,9 +527,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 個人メドレー=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker20.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves the 200m (4×50m) free relay on leaving, with the same steps and rules as
@@ -486,9 +546,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET フリーリレー=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker21.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves the 200m (4×50m) medley relay on leaving, with the same steps and rules as
@@ -502,9 +565,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET メドレーリレー=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker22.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 400m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -517,9 +583,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='400m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker23.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 400m individual medley on leaving, with the same steps and rules as
@@ -533,9 +602,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 個人メドレー=? WHERE 距離='400m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker24.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves the 400m (4×100m) free relay on leaving, with the same steps and rules as
@@ -549,9 +621,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET フリーリレー=? WHERE 距離='400m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker25.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves the 400m (4×100m) medley relay on leaving, with the same steps and rules as
@@ -565,9 +640,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET メドレーリレー=? WHERE 距離='400m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker26.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 800m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -580,9 +658,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='800m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker27.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves the 800m (4×200m) free relay on leaving, with the same steps and rules as
@@ -596,9 +677,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET フリーリレー=? WHERE 距離='800m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker28.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Saves 1500m freestyle on leaving, with the same steps and rules as
@@ -612,9 +696,12 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='1500m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker29.Value))
         cn.Open()                           '接続成功
-        SQL.ExecuteNonQuery()
-        'P2.データベース接続を閉じる
-        cn.Close()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            'P2.データベース接続を閉じる
+            cn.Close()
+        End Try
     End Sub
 
 
