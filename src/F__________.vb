@@ -27,6 +27,8 @@ Public Class F_プロジェクター出力
 
         Dim Zero As Integer
         Zero = sdr.Item("ゼロレーン使用")
+        sdr.Close()
+        cn.Close()
 
         ' VB adds a numeric string and an Integer as numbers, so "10" with a setting of 1 shows
         ' 11.
