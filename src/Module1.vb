@@ -58,6 +58,7 @@ Module Module1
 
         h = (timeData1 - timeData1 Mod 10000) / 10000
         m = (timeData1 - h * 10000 - (timeData1 - h * 10000) Mod 100) / 100
+        If m >= 60 Then GoTo 999
         s = (timeData1 / 100 - h * 100 - m) * 100
 
         If h <= 9 And h >= 1 Then

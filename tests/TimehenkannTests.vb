@@ -18,6 +18,7 @@ Public Class TimehenkannTests
     <InlineData("1:2:3", "入力されたタイムデータは間違えてます。")>
     <InlineData("1.2.3", "入力されたタイムデータは間違えてます。")>
     <InlineData("10000.00", "入力されたタイムデータは間違えてます。")>
+    <InlineData("1:75.00", "入力されたタイムデータは間違えてます。")>
     <InlineData("1分5秒", "入力されたデータは間違えてます。")>
     <InlineData(".", "入力されたデータは間違えてます。")>
     Sub 形にならない入力は知らせて空を返す(input As String, message As String)
