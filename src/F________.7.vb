@@ -141,6 +141,18 @@ Public Class F_レース時間設定
     End Sub
 
     ''' <summary>
+    ''' Runs the LostFocus handler's UPDATE on the open cn, and closes cn even when the UPDATE fails, so
+    ''' that the next handler can set its ConnectionString.
+    ''' </summary>
+    Private Sub 更新して閉じる()
+        Try
+            SQL.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Closes this form, then builds a new main menu inside F_水泳競技大会システム. Clicking the button takes
     ''' focus from the current picker first, so that picker's LostFocus save runs before this
     ''' handler.
@@ -175,12 +187,8 @@ Public Class F_レース時間設定
         cn.Open()                           '接続成功
         ' Updates every row whose 距離 is '25m'. If no such row exists, nothing changes and no error
         ' is raised.
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 25m backstroke on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -193,12 +201,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 背泳ぎ=? WHERE 距離='25m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker2.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 25m breaststroke on leaving, with the same steps and rules as
@@ -212,12 +216,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 平泳ぎ=? WHERE 距離='25m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker3.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 25m butterfly on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -230,12 +230,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET バタフライ=? WHERE 距離='25m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker4.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 50m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -248,12 +244,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='50m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker5.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 50m backstroke on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -266,12 +258,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 背泳ぎ=? WHERE 距離='50m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker6.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 50m breaststroke on leaving, with the same steps and rules as
@@ -285,12 +273,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 平泳ぎ=? WHERE 距離='50m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker7.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 50m butterfly on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -303,12 +287,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET バタフライ=? WHERE 距離='50m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker8.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 100m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -321,12 +301,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker9.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 100m backstroke on leaving, with the same steps and rules as
@@ -340,12 +316,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 背泳ぎ=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker10.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 100m breaststroke on leaving, with the same steps and rules as
@@ -359,12 +331,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 平泳ぎ=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker11.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 100m butterfly on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -377,12 +345,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET バタフライ=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker12.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 100m individual medley on leaving, with the same steps and rules as
@@ -396,12 +360,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 個人メドレー=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker13.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves the 100m (4×25m) free relay on leaving, with the same steps and rules as
@@ -415,12 +375,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET フリーリレー=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker14.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves the 100m (4×25m) medley relay on leaving, with the same steps and rules as
@@ -434,12 +390,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET メドレーリレー=? WHERE 距離='100m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker15.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 200m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -452,12 +404,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker16.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 200m backstroke on leaving, with the same steps and rules as
@@ -471,12 +419,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 背泳ぎ=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker17.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 200m breaststroke on leaving, with the same steps and rules as
@@ -490,12 +434,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 平泳ぎ=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker18.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 200m butterfly on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -508,12 +448,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET バタフライ=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker19.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 200m individual medley on leaving, with the same steps and rules as
@@ -527,12 +463,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 個人メドレー=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker20.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves the 200m (4×50m) free relay on leaving, with the same steps and rules as
@@ -546,12 +478,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET フリーリレー=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker21.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves the 200m (4×50m) medley relay on leaving, with the same steps and rules as
@@ -565,12 +493,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET メドレーリレー=? WHERE 距離='200m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker22.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 400m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -583,12 +507,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='400m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker23.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 400m individual medley on leaving, with the same steps and rules as
@@ -602,12 +522,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 個人メドレー=? WHERE 距離='400m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker24.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves the 400m (4×100m) free relay on leaving, with the same steps and rules as
@@ -621,12 +537,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET フリーリレー=? WHERE 距離='400m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker25.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves the 400m (4×100m) medley relay on leaving, with the same steps and rules as
@@ -640,12 +552,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET メドレーリレー=? WHERE 距離='400m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker26.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 800m freestyle on leaving, with the same steps and rules as DateTimePicker1_LostFocus.
@@ -658,12 +566,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='800m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker27.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves the 800m (4×200m) free relay on leaving, with the same steps and rules as
@@ -677,12 +581,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET フリーリレー=? WHERE 距離='800m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker28.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
     ''' <summary>
     ''' Saves 1500m freestyle on leaving, with the same steps and rules as
@@ -696,12 +596,8 @@ Public Class F_レース時間設定
         SQL.CommandText = "UPDATE T_レース時間設定 SET 自由形=? WHERE 距離='1500m'"   'データ更新
         SQL.Parameters.AddWithValue("?", CStr(DateTimePicker29.Value))
         cn.Open()                           '接続成功
-        Try
-            SQL.ExecuteNonQuery()
-        Finally
-            'P2.データベース接続を閉じる
-            cn.Close()
-        End Try
+        'P2.データベース接続を閉じる
+        更新して閉じる()
     End Sub
 
 
