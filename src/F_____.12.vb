@@ -409,7 +409,7 @@ Public Class F_賞状印刷
                 Table.Clear()
                 ' Times are compared and sorted as text, so places are right only if every time
                 ' uses the same fixed-width layout as the starting string below.
-                SQL.CommandText = "Select * FROM T_エントリー情報 WHERE (IsNull(事由) Or (事由<>'OPEN' And 事由<>'失格' And 事由<>'失格1' And 事由<>'失格2' And 事由<>'失格3' And 事由<>'失格4' And 事由<>'棄権' And 事由<>'対象外')) And ゴールタイム IS NOT NULL And ゴールタイム <> '' And ゴールタイム  And プログラムNo=" & CStr(i) & "  ORDER BY ゴールタイム"
+                SQL.CommandText = "Select * FROM T_エントリー情報 WHERE (IsNull(事由) Or (事由<>'OPEN' And 事由<>'失格' And 事由<>'失格1' And 事由<>'失格2' And 事由<>'失格3' And 事由<>'失格4' And 事由<>'棄権' And 事由<>'対象外')) And ゴールタイム IS NOT NULL And ゴールタイム <> '' And プログラムNo=" & CStr(i) & "  ORDER BY ゴールタイム"
                 Adapter = New OleDbDataAdapter(SQL)
                 Adapter.Fill(Table)
                 DR = SQL.ExecuteReader

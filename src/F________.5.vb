@@ -477,8 +477,7 @@ Public Class F_メインメニュー
                 ReDim Preserve Lane_kyoku(q1)
 
                 ' past(q1) is the lane count for this program's round, and Lane_kyoku(q1) is the
-                ' number of venue lanes that round leaves empty. Any other round text leaves
-                ' past(q1) at 0, and the Mod below then divides by zero.
+                ' number of venue lanes that round leaves empty. A スイムオフ uses the final's lanes.
                 Select Case yosenketsu(q1)
                     Case "予選"
                         past(q1) = laneC_Max
@@ -486,7 +485,7 @@ Public Class F_メインメニュー
                     Case "タイム決勝"
                         past(q1) = LaneT_Max
                         Lane_kyoku(q1) = laneMax - LaneT_Max
-                    Case "決勝"
+                    Case "決勝", "スイムオフ"
                         past(q1) = LaneF_Max
                         Lane_kyoku(q1) = laneMax - LaneF_Max
                 End Select
@@ -1337,7 +1336,7 @@ Public Class F_メインメニュー
                 Table.Clear()
                 ' Status rows and empty goal times are excluded here, so they keep the ranks set
                 ' above.
-                SQL.CommandText = "Select * FROM T_エントリー情報 WHERE (IsNull(事由) Or (事由<>'OPEN' And 事由<>'失格' And 事由<>'失格1' And 事由<>'失格2' And 事由<>'失格3' And 事由<>'失格4' And 事由<>'棄権' And 事由<>'対象外')) And ゴールタイム IS NOT NULL And ゴールタイム <> '' And ゴールタイム  And プログラムNo=" & q1 & "  ORDER BY ゴールタイム"
+                SQL.CommandText = "Select * FROM T_エントリー情報 WHERE (IsNull(事由) Or (事由<>'OPEN' And 事由<>'失格' And 事由<>'失格1' And 事由<>'失格2' And 事由<>'失格3' And 事由<>'失格4' And 事由<>'棄権' And 事由<>'対象外')) And ゴールタイム IS NOT NULL And ゴールタイム <> '' And プログラムNo=" & q1 & "  ORDER BY ゴールタイム"
                 Adapter = New OleDbDataAdapter(SQL)
                 Adapter.Fill(Table)
 

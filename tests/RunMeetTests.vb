@@ -36,9 +36,10 @@ Public Class RunMeetTests
     End Sub
 
     <Fact>
-    Sub 班組はやり直せるが_ゴールタイムが入ると断り_メニューはそのまま使える()
+    Sub 班組はスイムオフを加えてもやり直せるが_ゴールタイムが入ると断り_メニューはそのまま使える()
         Ui.Run(Sub()
                    Dim menu = SeededMeet()
+                   Meet.AddEvent(3, "スイムオフ", "50m", "自由形")
                    menu.班組.PerformClick()
                    Assert.Equal("班組処理が終了しました。", Ui.Messages.Last())
                    Assert.Equal(12, Meet.Lanes("プログラムNo = 1").Length)
