@@ -193,9 +193,11 @@ Public Class F_エントリー登録
                 Next
                 cn.Close()                  '接続終了
             Catch ex As Exception
-                ' Any failure stops the import with no message, and the completion message below
-                ' still shows.
+                ' A failure stops the import. Rows written before it stay in the database.
+                MessageBox.Show(ex.Message & vbNewLine & "Excelデータの取り込みを中断しました。データを修正後、再度取り込みを行ってください。",
+                                "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 cn.Close()
+                Exit Sub
             End Try
             'Excelグリッドの開放
             エントリー情報.Focus()                                                          '初期フォーカス?
@@ -321,7 +323,7 @@ Public Class F_エントリー登録
                     ' updates that row.
                     Case DataRowState.Modified '変更された行
                         If IsDBNull(r("学年")) Then
-                            SQL.CommandText = "UPDATE T_エントリー情報 Set エントリー番号 = ?,氏名 = ?,フリガナ = ?,クラス区分 = ?,所属 = ?,エントリー距離 = ?,エントリー種目 = ?,エントリータイム = ?,事由 = ? WHERE エントリー番号 = ?"
+                            SQL.CommandText = "UPDATE T_エントリー情報 Set エントリー番号 = ?,氏名 = ?,フリガナ = ?,クラス区分 = ?,学年 = NULL,所属 = ?,エントリー距離 = ?,エントリー種目 = ?,エントリータイム = ?,事由 = ? WHERE エントリー番号 = ?"
                             パラメータ設定(r("エントリー番号"), r("氏名").ToString(), r("フリガナ").ToString(), r("クラス区分"), r("所属").ToString(), r("エントリー距離").ToString(), r("エントリー種目").ToString(), r("エントリータイム").ToString(), r("事由").ToString(), r("エントリー番号", DataRowVersion.Original))
                         Else
                             SQL.CommandText = "UPDATE T_エントリー情報 Set エントリー番号 = ?,氏名 = ?,フリガナ = ?,クラス区分 = ?,学年 = ?,所属 = ?,エントリー距離 = ?,エントリー種目 = ?,エントリータイム = ?,事由 = ? WHERE エントリー番号 = ?"

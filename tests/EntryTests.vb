@@ -45,7 +45,7 @@ Public Class EntryTests
     End Function
 
     <Fact>
-    Sub 打ち込んだエントリーはタイムをそろえて保存され_決まった種目しか入らない()
+    Sub 打ち込んだエントリーはタイムをそろえて保存され_決まった種目しか入らない_消した学年は消える()
         Ui.Run(Sub()
                    Dim form = OpenEntries()
                    Dim grid = form.エントリー情報
@@ -56,11 +56,19 @@ Public Class EntryTests
                    form.閉じる.PerformClick()
                    Dim rows = App.Rows("SELECT エントリー番号, 氏名, フリガナ, クラス区分, 学年, 所属, エントリー距離, エントリー種目, エントリータイム, 事由 FROM T_エントリー情報 ORDER BY エントリー番号")
                    Assert.Equal({"1,山田太郎,ヤマダタロウ,1,5,A小,50m,自由形,   35.20,", "2,佐藤花子,サトウハナコ,1,,B小,100m,背泳ぎ, 1:30.00,OPEN"}, rows.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)).ToArray())
+
+                   App.Screen(Of F_メインメニュー)().エントリー登録.PerformClick()
+                   form = App.Screen(Of F_エントリー登録)()
+                   Hands.Click(form.エントリー情報, 0, 4)
+                   Hands.Press(form.エントリー情報, Keys.Delete)
+                   Hands.Click(form.エントリー情報, 1, 4)
+                   form.閉じる.PerformClick()
+                   Assert.True(IsDBNull(App.Rows("SELECT 学年 FROM T_エントリー情報 WHERE エントリー番号 = 1").Rows(0)(0)))
                End Sub)
     End Sub
 
     <Fact>
-    Sub Excelの取り込みは表を入れ替え_タイムのない行も入る()
+    Sub Excelの取り込みは表を入れ替え_タイムのない行も入り_入らない行は知らせる()
         Ui.Run(Sub()
                    Dim form = OpenEntries(2)
                    Dim file = Workbook({New Object() {1, "山田太郎", "ヤマダタロウ", 1, 5, "A小", "50m", "自由形", "35.2"},
@@ -73,6 +81,13 @@ Public Class EntryTests
                    Dim rows = App.Rows("SELECT エントリー番号, 氏名, 学年, エントリー距離, エントリータイム, 事由 FROM T_エントリー情報 ORDER BY エントリー番号")
                    Assert.Equal({"1,山田太郎,5,50m,   35.20,", "2,鈴木一郎,,リレーのみ,,", "3,佐藤花子,6,100m, 1:30.50,OPEN"}, rows.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)).ToArray())
                    Assert.Equal(3, App.Screen(Of F_エントリー登録)().エントリー情報.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+
+                   file = Workbook({New Object() {1, "山田太郎", "ヤマダタロウ", 1, 5, "A小", "50m", "自由形", "35.2"},
+                                    New Object() {1, "鈴木一郎", "スズキイチロウ", 1, 4, "B小", "50m", "自由形", "36.0"}})
+                   Ui.Answers.Enqueue(DialogResult.Yes)
+                   Ui.Answers.Enqueue(file)
+                   App.Screen(Of F_エントリー登録)().Excel取り込み.PerformClick()
+                   Assert.Contains("Excelデータの取り込みを中断しました。", Ui.Messages.Last())
                End Sub)
     End Sub
 

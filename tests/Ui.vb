@@ -131,6 +131,11 @@ Public Module Hands
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Presses a key on a control (its KeyDown, as the keyboard raises it).</summary>
+    Sub Press(control As Control, key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, New Object() {New KeyEventArgs(key)})
+    End Sub
+
     ''' <summary>Clicks a cell of the grid.</summary>
     Sub Click(grid As MonoForms.DataGridView, row As Integer, column As Integer)
         grid.CurrentCell = grid(column, row)
